@@ -1,0 +1,20 @@
+-- Database of the care-insurance claims program (SQLite). Run once when the file is new.
+
+-- 事業所
+CREATE TABLE Office (
+    OfficeNo TEXT PRIMARY KEY,
+    OfficeName TEXT NOT NULL,
+    OfficeKind TEXT NOT NULL,            -- 1:自社 2:職業紹介 3:他社
+    MenuShowType TEXT NOT NULL DEFAULT '1',  -- メニュー表示(1:従来 2-5:新レイアウト)
+    SocialWelfareReduction INTEGER NOT NULL DEFAULT 0  -- 社会福祉法人軽減
+);
+
+-- 事業所のサービス
+CREATE TABLE OfficeService (
+    OfficeNo TEXT NOT NULL,
+    ServiceKindCode TEXT NOT NULL,
+    StartMonth TEXT NOT NULL,
+    EndMonth TEXT NOT NULL DEFAULT '999999',
+    Syogukaizen TEXT NOT NULL DEFAULT '',   -- 処遇改善加算
+    PRIMARY KEY (OfficeNo, ServiceKindCode, StartMonth)
+);
