@@ -18,3 +18,26 @@ CREATE TABLE OfficeService (
     Syogukaizen TEXT NOT NULL DEFAULT '',   -- 処遇改善加算
     PRIMARY KEY (OfficeNo, ServiceKindCode, StartMonth)
 );
+
+-- 事業所のケアマネジャー
+CREATE TABLE CareManager (
+    OfficeNo TEXT NOT NULL,
+    CareManagerNo TEXT NOT NULL,
+    CareManagerName TEXT NOT NULL DEFAULT '',
+    PRIMARY KEY (OfficeNo, CareManagerNo)
+);
+
+-- 事業所サービスのサービス形態(事業所サービスごとに保持する行)
+CREATE TABLE OfficeServiceStyle (
+    OfficeNo TEXT NOT NULL,
+    ServiceKindCode TEXT NOT NULL,
+    StartMonth TEXT NOT NULL,
+    ServiceStyle TEXT NOT NULL,
+    PRIMARY KEY (OfficeNo, ServiceKindCode, StartMonth, ServiceStyle)
+);
+
+-- 解除届理由ごとの終了年月
+CREATE TABLE KaijoReason (
+    KaijoReasonCode TEXT PRIMARY KEY,
+    TkyEndYm TEXT NOT NULL
+);
