@@ -89,5 +89,79 @@ Namespace Util.Info
             WriteValue(SECTION_SETTING, "LastLoginNo", officeNo)
         End Sub
 
+        ''' <summary>インストールしたプログラムのバージョン([Version] IniVersion)</summary>
+        Public Function GetZalvariaIniVersion() As String
+            Return ReadValue("Version", "IniVersion")
+        End Function
+
+        ''' <summary>アプリケーションが記録したバージョン</summary>
+        Public Function GetZalvariaVersion() As String
+            Return ReadValue("Version", "ZalvariaVersion")
+        End Function
+
+        Public Sub SetZalvariaVersion(ByVal version As String)
+            WriteValue("Version", "ZalvariaVersion", version)
+        End Sub
+
+        ''' <summary>最後にデータの適正化を行った日(yyyyMMdd。未実行なら空文字)</summary>
+        Public Function GetLastOptimizationDate() As String
+            Return ReadValue(SECTION_SETTING, "LastOptimizationDate")
+        End Function
+
+        Public Sub SetLastOptimizationDate(ByVal optimizationDate As String)
+            WriteValue(SECTION_SETTING, "LastOptimizationDate", optimizationDate)
+        End Sub
+
+        ''' <summary>自動通知("true"/"false"。未設定なら空文字)</summary>
+        Public Function Getdownload() As String
+            Return ReadValue(SECTION_SETTING, "Download")
+        End Function
+
+        Public Sub SetDownload(ByVal download As String)
+            WriteValue(SECTION_SETTING, "Download", download)
+        End Sub
+
+        ''' <summary>伝送通信ソフトの実行ファイル</summary>
+        Public Function GetDensoAppFilePath() As String
+            Return ReadPath("DensoApp", "..\Kaigo_D\Application\Kaigo_D.exe")
+        End Function
+
+        Public Function IsInstalledDenso() As Boolean
+            Return File.Exists(GetDensoAppFilePath())
+        End Function
+
+        ''' <summary>制度更新ファイル(Download フォルダに置かれる実行ファイルの名前)</summary>
+        Public Function GetSkaigo80File() As String
+            Return ReadValue(SECTION_SETTING, "Skaigo80File", "Skaigo80.exe")
+        End Function
+
+        ''' <summary>旧バージョン(Ver.3.1)のデータファイル</summary>
+        Public Function GetZalvariaVer31MdbFilePath() As String
+            Return ReadPath("ZalvariaVer31Mdb", "..\Kaigo_Ver31\Data\Kaigo_L.db")
+        End Function
+
+        Public Function IsInstalledZalvariaVer31() As Boolean
+            Return File.Exists(GetZalvariaVer31MdbFilePath())
+        End Function
+
+        ''' <summary>旧バージョンのデータを引き継ぎ済みか</summary>
+        Public Function IsConverted() As Boolean
+            Return ReadValue(SECTION_SETTING, "Converted") = "1"
+        End Function
+
+        Public Sub SetConverted(ByVal converted As Boolean)
+            WriteValue(SECTION_SETTING, "Converted", If(converted, "1", "0"))
+        End Sub
+
+        ''' <summary>自動バックアップの保存先</summary>
+        Public Function GetBackupDirectory() As String
+            Return ReadDirectory("Backup", "Backup")
+        End Function
+
+        ''' <summary>ページを開くブラウザ([Setting] Browser = "実行ファイル,名前"。空なら既定のブラウザ)</summary>
+        Public Function GetBrowser() As String
+            Return ReadValue(SECTION_SETTING, "Browser")
+        End Function
+
     End Class
 End Namespace

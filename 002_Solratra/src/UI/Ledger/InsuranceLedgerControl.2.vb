@@ -247,7 +247,7 @@ Partial Public Class InsuranceLedgerControl
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tlb_Menu_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+    Private Sub tlb_Menu_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles tlb_Menu.ButtonClick
         Me.tlb_Menu.Focus()
         ' The index counts every button in the toolbar's collection. Inserting or reordering
         ' buttons changes which action each case runs.
@@ -286,7 +286,7 @@ Partial Public Class InsuranceLedgerControl
         End Select
     End Sub
 
-    Private Sub btn_Shusei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Shusei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Shusei.Click
 
         '表示されているデータを保有しているInsuranceを取得
         SetCurrentInsuranceLimitBase()

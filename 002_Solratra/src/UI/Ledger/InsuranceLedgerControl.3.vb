@@ -411,6 +411,7 @@ Partial Public Class InsuranceLedgerControl
         End If
 
         currentInsurance = New Insurance
+        currentInsurances = New ArrayList
         SetInsertMode()
         ClearGrpInsuranceInfo()
         ' Defaults are filled after the group is cleared, so they are what remains on screen for

@@ -474,6 +474,9 @@ Partial Public Class InsuranceLedgerControl
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub PrintReport()
+        Do Until PrintPreviewForm.IsHandleCreated
+            System.Threading.Thread.Sleep(10)
+        Loop
         Try
             ' Column 0 of the selected listViewData row is the insurer number and column 1 is the
             ' start month. The report is fetched fresh from the controller, not taken from screen
@@ -528,7 +531,7 @@ Partial Public Class InsuranceLedgerControl
     ''' <param name="sender">Control</param>
     ''' <param name="e">KeyPressEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub inm_Kaigo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub inm_Kaigo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles inm_Kaigo1.KeyPress, inm_Kaigo2.KeyPress, inm_Kaigo3.KeyPress, inm_Kaigo4.KeyPress, inm_Kaigo5.KeyPress
         ' Only the minus key is blocked here. Text that arrives by paste does not raise KeyPress.
         Select Case e.KeyChar.ToString
             Case "-" ' マイナス記号の場合は入力不可
@@ -543,7 +546,7 @@ Partial Public Class InsuranceLedgerControl
     ''' <param name="sender">Control</param>
     ''' <param name="e">KeyPressEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub inm_Shien_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub inm_Shien_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles inm_Shien1.KeyPress, inm_Shien2.KeyPress
         Select Case e.KeyChar.ToString
             Case "-" ' マイナス記号の場合は入力不可
                 e.Handled = True
@@ -557,7 +560,7 @@ Partial Public Class InsuranceLedgerControl
     ''' <param name="sender">Control</param>
     ''' <param name="e">KeyPressEventArgs</param>
     ''' <remarks></remarks>
-    Private Sub inm_Jigyo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub inm_Jigyo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles inm_Jigyo.KeyPress
         Select Case e.KeyChar.ToString
             Case "-" ' マイナス記号の場合は入力不可
                 e.Handled = True

@@ -346,9 +346,9 @@ Partial Public Class InsuranceLedgerControl
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only where it is called explicitly.
+    ''' Runs when the user changes the start month.
     ''' </summary>
-    Private Sub icmb_NengetsuEra_DateChanged()
+    Private Sub icmb_NengetsuEra_DateChanged() Handles icmb_NengetsuEra.DateChanged
         If Not (Me.icmb_NengetsuEra.DominicalDate.Equals("")) Then
             '和暦年月が入っている場合 
 

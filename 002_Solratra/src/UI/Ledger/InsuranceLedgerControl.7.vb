@@ -154,7 +154,7 @@ Partial Public Class InsuranceLedgerControl
     '備考　：      
     '修歴  : 　　　2005/10/31 作成
     '*****************************************
-    Private Sub btn_Touroku_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_Touroku_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Touroku.Click
         ' Layout stays suspended through the whole registration, so the many visibility changes
         ' redraw only once.
         Me.SuspendLayout()
@@ -243,7 +243,7 @@ Partial Public Class InsuranceLedgerControl
     '修歴  : 　　　2005/10/31 作成
     '　　　  : 　　2006/07/07 「削除中に操作ミス」対策
     '*****************************************
-    Private Sub btn_Cancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_Cancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
 
         ' Reference mode never holds edits, so it resets without asking.
         If strIsRef Then
@@ -291,7 +291,7 @@ Partial Public Class InsuranceLedgerControl
     '備考　：      
     '修歴  : 　　　2005/10/31 作成
     '*****************************************
-    Private Sub spr_ServiceList_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub spr_ServiceList_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles spr_ServiceList.CellDoubleClick
 
         ' RowIndex -1 is the header row, so header double clicks are ignored.
         If e.RowIndex >= 0 Then
@@ -312,7 +312,7 @@ Partial Public Class InsuranceLedgerControl
     '備考　：      
     '修歴  : 　　　2013/01/30 新規作成
     '*****************************************
-    Private Sub spr_ServiceList_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub spr_ServiceList_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles spr_ServiceList.CellClick
 
         ' A header click (RowIndex -1) leaves the current selection alone.
         If e.RowIndex >= 0 Then
@@ -378,7 +378,7 @@ Partial Public Class InsuranceLedgerControl
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem.Click
         Me.ActiveControl = Me.icmb_Insurer
         Me.ActiveControl.Focus()
         Me.ActiveControl = Me.icmb_Insurer
@@ -387,7 +387,7 @@ Partial Public Class InsuranceLedgerControl
         Me.ActiveControl.Focus()
     End Sub
 
-    Private Sub ToolStripMenuItem_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem.DropDownOpening
         SetFormHelp.SetSubItem(Me.mnu_Manual)
     End Sub
 
@@ -528,9 +528,9 @@ Partial Public Class InsuranceLedgerControl
 
         If e.KeyCode = Keys.Delete Then
 
-            ' SelectedIndex -1 means no region class. Registration then skips rebuilding the price
+            ' The blank item 0 means no region class. Registration then skips rebuilding the price
             ' list.
-            Me.icmb_ChiikiKubun.SelectedIndex = -1
+            Me.icmb_ChiikiKubun.SelectedIndex = 0
         End If
 
     End Sub

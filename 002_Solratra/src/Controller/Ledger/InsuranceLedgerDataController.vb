@@ -1,4 +1,4 @@
-Namespace Solratra.Zalvaria.Jigyosyo.Controller.Ledger
+Namespace Controller.Ledger
     ''' <summary>
     ''' 保険台帳を表示するデータを操作するコントローラクラス
     ''' </summary>

@@ -1,9 +1,9 @@
-Imports Solratra.Zalvaria.Jigyosyo.Business.Ledger.MUser
-Imports Solratra.Zalvaria.Jigyosyo.Business.Ledger.MInsurance.TO
-Imports Solratra.Zalvaria.Jigyosyo.Business.Ledger.MInsurance
-Imports Solratra.Zalvaria.Jigyosyo.Business.Master
-Imports Solratra.Zalvaria.Jigyosyo.Business.ControlMaster
-Namespace Solratra.Zalvaria.Jigyosyo.Controller.Ledger
+Imports Business.Ledger.MUser
+Imports Business.Ledger.MInsurance.TO
+Imports Business.Ledger.MInsurance
+Imports Business.Master
+Imports Business.ControlMaster
+Namespace Controller.Ledger
     ''' <summary>
     ''' 保険台帳データを操作するコントローラクラス
     ''' </summary>
@@ -67,9 +67,9 @@ Namespace Solratra.Zalvaria.Jigyosyo.Controller.Ledger
         ''' 保険台帳を更新する
         ''' </summary>
         ''' <remarks>保険台帳と保険単価情報を更新する</remarks>
-        Sub ModifyInsurance(ByVal insurance As Business.Ledger.MInsurance.TO.Insurance)
+        Sub ModifyInsurance(ByVal insurance As Business.Ledger.MInsurance.TO.Insurance, ByVal oldInsurance As Business.Ledger.MInsurance.TO.Insurance)
             ' Per the remarks, the update covers both the ledger and its unit-price data.
-            InsuranceLedger.GetInstance.ModifyInsurance(insurance)
+            InsuranceLedger.GetInstance.ModifyInsurance(insurance, oldInsurance)
         End Sub
         ''' <summary>
         ''' 料率按分マスタを取得する
