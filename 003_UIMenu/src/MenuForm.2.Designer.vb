@@ -6,7 +6,7 @@ Partial Class MenuForm
         optimizeError = Nothing
         SelectedBtnBackColor = System.Drawing.Color.FromArgb(255, 199, 60)
         currentFormID = MenuForm.FormID.None
-        trialMasterDataLimitCautionForm = New Global.TrialMasterDataLimitCautionForm()
+        trialMasterDataLimitCautionForm = New Global.UI.Menu.TrialMasterDataLimitCautionForm()
         commInfo = New CommonInfo()
         manuaFlg = True
         InitializeComponent()

@@ -1,7 +1,7 @@
 Imports Business.ControlMaster.TO
 Imports Business.Converter
-Imports GARTEDOR_BL_NOTIFICATION
-Imports GARTEDOR_DL_SUPPORT
+Imports KDS_BL_NOTIFICATION
+Imports KDS_DL_SUPPORT
 Imports Util.Resource
 Imports Util.Info
 Imports Util.DateUtil
@@ -192,7 +192,7 @@ Partial Public Class MenuForm
         End If
 
         'マニュアル手動ダウンロードの処理は、バックグラウンドで動作させる
-        If "TRUE".Equals(appInfo.Getdownload().ToUpper()) Then
+        If Me.mnu_DownLoad.Checked Then
             '更新モジュールのダウンロード
             Dim t As New System.Threading.Thread(New ThreadStart(AddressOf Me.ManualDownload))
             t.Priority = ThreadPriority.BelowNormal
@@ -632,7 +632,7 @@ Partial Public Class MenuForm
                 '202204以降の場合
                 If service.GetSyogukaizen().Equals("3") OrElse service.GetSyogukaizen().Equals("4") Then
                     '滅失対応警告フォームの表示
-                    Dim limit As New Global.LimitForm()
+                    Dim limit As New Global.UI.Menu.LimitForm()
                     limit.ShowDialog()
                     '処理終了
                     Return

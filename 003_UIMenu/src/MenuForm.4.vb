@@ -56,7 +56,7 @@ Private Sub mnu_MasterHP_Click(sender As Object, e As EventArgs) Handles mnu_Mas
             If InStr(1, MasterHPURLPath, ControlChars.NullChar) = 0 Then
                 MasterHPURLPath = MasterHPURLPath
             Else
-                MasterHPURLPath = MasterHPURLPath.Substring(1, InStr(1, MasterHPURLPath, ControlChars.NullChar) - 1)
+                MasterHPURLPath = MasterHPURLPath.Substring(0, InStr(1, MasterHPURLPath, ControlChars.NullChar) - 1)
             End If
 
         Else

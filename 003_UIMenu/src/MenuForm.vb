@@ -67,7 +67,7 @@ Partial Public Class MenuForm
     ''' <summary>
     ''' 体験版期間延長用告知フォーム
     ''' </summary>
-    Private trialMasterDataLimitCautionForm As Global.TrialMasterDataLimitCautionForm
+    Private trialMasterDataLimitCautionForm As Global.UI.Menu.TrialMasterDataLimitCautionForm
 
 #Region "定数"
     '' 体験版期間延長
@@ -120,5 +120,31 @@ Partial Public Class MenuForm
     ''' </summary>
     Private manuaFlg As Boolean
 #End Region
+
+    ''' <summary>
+    ''' メニューから開いている画面のID(None = 開いている画面なし)
+    ''' </summary>
+    Public Enum FormID
+        None = 0
+        Invoice
+        Benefit
+        Reexamination
+        PreSender
+        Denso
+        Print
+        Master
+        Ledger
+        Joseihi
+        CarePlan
+    End Enum
+
+    ''' <summary>
+    ''' ボタンを押したままマウスを動かす間、押したコントロールがマウスを捕捉し続ける
+    ''' </summary>
+    Private Sub Control_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button <> MouseButtons.None Then
+            CType(sender, Control).Capture = True
+        End If
+    End Sub
 
 End Class

@@ -1,10 +1,10 @@
 Imports System.Threading
 
-Imports UI.Controller.Master
+Imports Controller.Master
 Imports Util.Info
 Imports KDS_DL_MANUALDOWNLOAD
 Imports KDS_DL_SUPPORT
-Imports U_Ledger_Master_Office.UI.Menu
+Imports UI.Ledger
 
 ''' <summary>
 ''' Support-information window. The page is built as HTML, written to a file next to the executable,
@@ -348,6 +348,8 @@ Public Class SupportForm
     End Sub
 
     Private Sub PrintReport()
+        ' InvokeRequired is only reliable once ShowDialog has created the preview's window handle.
+        Do Until Me.PrintPreviewForm.IsHandleCreated : Thread.Sleep(10) : Loop
 
         Try
 

@@ -91,8 +91,13 @@ Namespace CustomControl
             lst_Items.Visible = False
         End Sub
 
+        ''' <summary>欄を押したとき: 画面がクリックで一覧を閉じる処理を終えてから一覧を開閉する</summary>
+        Private Sub DropDown_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_DropDown.Click, txt_Text.Click
+            BeginInvoke(New MethodInvoker(AddressOf ShowList))
+        End Sub
+
         ''' <summary>一覧を開く(画面の上で、この欄の下に出す)</summary>
-        Private Sub ShowList() Handles btn_DropDown.Click, txt_Text.Click
+        Private Sub ShowList()
             If lst_Items.Visible Then
                 SetListViewDisplay()
                 Return

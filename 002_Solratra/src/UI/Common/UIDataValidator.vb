@@ -47,6 +47,11 @@ Namespace UI
             End If
         End Sub
 
+        ''' <summary>半角英数小文字(0-9, a-z)だけか</summary>
+        Public Shared Sub CheckNumberSmallLetter(ByVal ctrl As Control)
+            If Not RegularExpressions.Regex.IsMatch(ctrl.Text, "^[0-9a-z]*$") Then Fail(ctrl, "WKN306")
+        End Sub
+
         ''' <summary>値が min～max か(未入力も誤り)。誤りは code のメッセージ</summary>
         Public Shared Sub CheckRange(ByVal ctrl As CustomNumber, ByVal min As Integer, ByVal max As Integer, ByVal code As String)
             If ctrl.Text.Trim().Length = 0 OrElse ctrl.Value < min OrElse ctrl.Value > max Then Fail(ctrl, code)

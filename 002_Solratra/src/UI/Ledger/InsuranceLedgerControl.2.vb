@@ -34,7 +34,9 @@ Partial Public Class InsuranceLedgerControl
         ' VisibleChanged again. Without this it would re-enter itself. It is attached again at the
         ' end.
         RemoveHandler Me.spr_ServiceListVsBar.VisibleChanged, AddressOf Spr_ServiceList_VsBar_VisibleChanged
-        If spr_ServiceListVsBar.Visible = False Then
+        ' Only while the rows overflow the grid: a grid that hides the bar on every layout when all
+        ' rows fit (Mono) would otherwise hide and show it again without end.
+        If spr_ServiceListVsBar.Visible = False AndAlso spr_ServiceList.DisplayedRowCount(False) < spr_ServiceList.RowCount Then
             Dim VScrollbarBarHeigt As Integer = 2
             ' The bar sits 1 pixel in from the grid's right and top edges. With a client width of
             ' 500 and a bar width of 17, x is 482.
