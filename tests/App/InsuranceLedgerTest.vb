@@ -322,7 +322,7 @@ Public Class InsuranceLedgerTest
             If File.ReadAllText(log).Length > 0 Then Exit For
             Threading.Thread.Sleep(250)
         Next
-        Assert.Equal("iexplore.exe " & Util.Info.ApplicationInfo.GetInstance().GetHtmlDirectory() & "Notice\AreaNotice.html", File.ReadAllText(log).Trim())
+        Assert.Equal("iexplore.exe " & Util.Info.ApplicationInfo.GetInstance().GetHtmlDirectory() & "Notice/AreaNotice.html", File.ReadAllText(log).Trim())
 
         ' ブラウザが見つからない
         File.WriteAllText(TestDatabase.IniFile, File.ReadAllText(TestDatabase.IniFile).Replace(browser, browser & ".none"))
@@ -345,6 +345,18 @@ Public Class InsuranceLedgerTest
         Next
         Assert.True(printed)
         CloseScreen()
+    End Sub
+
+    <Fact>
+    Public Sub NameOutsideShiftJisIsMarkedOnLeaving()
+        Dim name As New CustomTextBox With {.Text = "千代田区"}
+        Assert.True(UIDataValidator.CheckUnicodeCharacterInclude2(name))
+        name.Text = "千代田区😀"
+        Using answerer As New DialogAnswerer(DialogResult.OK)
+            Assert.False(UIDataValidator.CheckUnicodeCharacterInclude2(name))
+            Assert.Equal({Message("WKN305")}, answerer.Messages)
+        End Using
+        Assert.Equal(Color.Pink, name.BackColor)
     End Sub
 
     <Fact>

@@ -116,7 +116,7 @@ Namespace CustomControl
 
         ''' <summary>利用者が一覧の行を選んだ</summary>
         Private Sub lst_Items_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lst_Items.SelectedIndexChanged
-            If updating OrElse Not lst_Items.Visible OrElse lst_Items.SelectedIndices.Count = 0 Then Return
+            If updating OrElse lst_Items.SelectedIndices.Count = 0 Then Return
             SelectedIndex = lst_Items.SelectedIndices(0)
             SetListViewDisplay()
             RaiseEvent SelectTextChanged(Me, EventArgs.Empty)

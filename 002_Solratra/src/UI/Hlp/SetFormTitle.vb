@@ -4,9 +4,9 @@ Namespace UI.Hlp
     ''' </summary>
     Public Class SetFormTitle
 
-        ''' <summary>画面名のタイトル(参照モードは「(参照)」を付ける)</summary>
+        ''' <summary>画面名のタイトル</summary>
         Public Shared Function SetTitle(ByVal commInfo As CommonInfo) As String
-            Return commInfo.GamenName & If(commInfo.IsReference, "(参照)", String.Empty)
+            Return commInfo.GamenName
         End Function
 
     End Class

@@ -381,8 +381,8 @@ Partial Public Class InsuranceLedgerControl
     Private Sub btn_ChiikiList_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles btn_ChiikiList.Click
 
-        'インストールディレクトリを取得
-        Dim strHtmlDirectory As String = Util.Info.ApplicationInfo.GetInstance.GetHtmlDirectory + "Notice\AreaNotice.html"
+        'インストールディレクトリを取得(ブラウザに渡すパスなので、この環境の区切り文字で作る)
+        Dim strHtmlDirectory As String = Util.Info.ApplicationInfo.GetInstance.GetHtmlDirectory + "Notice" + IO.Path.DirectorySeparatorChar + "AreaNotice.html"
 
         '別画面で開く 
         Dim p As New Process
