@@ -216,7 +216,7 @@ Public Class MasterMenuForm
                         Me.btn_ToEnable.BackgroundImage = My.Resources.Resources.enabled
                         Me.btn_ToDisable.Enabled = False
                         Me.btn_ToDisable.BackgroundImage = My.Resources.Resources.disEnabled
-                        btn_TokuteiMaster.Enabled = Not New Controller.Master.MedicalCareMasterController().IsImported()
+                        btn_TokuteiMaster.Enabled = False
                         Me.Cursor = Cursors.Default
 
                         Exit Do
