@@ -57,6 +57,18 @@ static char *read_all(const char *path)
     return buf;
 }
 
+/* Copies the line at p into line (LINE_MAX_LEN bytes, cut if longer); returns the next line. */
+static char *copy_line(char *p, char *line)
+{
+    char *end = strchr(p, '\n');
+    size_t len = end ? (size_t)(end - p) : strlen(p);
+    if (len >= LINE_MAX_LEN)
+        len = LINE_MAX_LEN - 1;
+    memcpy(line, p, len);
+    line[len] = '\0';
+    return end ? end + 1 : p + strlen(p);
+}
+
 int GetPrivateProfileString(const char *app, const char *key, const char *def,
                             char *ret, int size, const char *file)
 {
@@ -70,13 +82,7 @@ int GetPrivateProfileString(const char *app, const char *key, const char *def,
     to_unix_path(file ? file : "", path, sizeof(path));
     content = read_all(path);
     for (p = content; p && *p; p = next) {
-        next = strchr(p, '\n');
-        size_t len = next ? (size_t)(next - p) : strlen(p);
-        if (len >= sizeof(line))
-            len = sizeof(line) - 1;
-        memcpy(line, p, len);
-        line[len] = '\0';
-        next = next ? next + 1 : p + strlen(p);
+        next = copy_line(p, line);
         if ((sec = section_of(line)) != NULL) {
             in_section = strcasecmp(sec, app ? app : "") == 0;
             continue;
@@ -111,13 +117,7 @@ int WritePrivateProfileString(const char *app, const char *key, const char *val,
         return 0;
     }
     for (p = content; p && *p; p = next) {
-        next = strchr(p, '\n');
-        size_t len = next ? (size_t)(next - p) : strlen(p);
-        if (len >= sizeof(line))
-            len = sizeof(line) - 1;
-        memcpy(line, p, len);
-        line[len] = '\0';
-        next = next ? next + 1 : p + strlen(p);
+        next = copy_line(p, line);
         char copy[LINE_MAX_LEN];
         strcpy(copy, line);
         if ((sec = section_of(copy)) != NULL) {
