@@ -93,8 +93,7 @@ CREATE TABLE TrialUnitMaster (
 -- 単位数マスタの取込み(Kind 1:介護給付費単位数表標準マスタ 2:特定診療 9:試用版)。Version は版の年月 yyyyMM
 CREATE TABLE UnitMasterImport (
     Kind TEXT PRIMARY KEY,
-    Version TEXT NOT NULL,
-    ImportedDate TEXT NOT NULL
+    Version TEXT NOT NULL
 );
 
 -- ケアプラン(取込み分)

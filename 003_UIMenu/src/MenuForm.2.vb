@@ -192,7 +192,7 @@ Partial Public Class MenuForm
         End If
 
         'マニュアル手動ダウンロードの処理は、バックグラウンドで動作させる
-        If Me.mnu_DownLoad.Checked Then
+        If "TRUE".Equals(appInfo.Getdownload().ToUpper()) Then
             '更新モジュールのダウンロード
             Dim t As New System.Threading.Thread(New ThreadStart(AddressOf Me.ManualDownload))
             t.Priority = ThreadPriority.BelowNormal

@@ -27,16 +27,16 @@ Partial Public Class MenuForm
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowWarningDialog(ex)
                 Me.Cursor = Cursors.Default
-                ' The menu is refreshed (buttons enabled again), and currentFormID is reset, so
-                ' the menu counts no screen as open.
-                Me.UpdateMenu()
+                ' The last control in the form's collection is taken off, and currentFormID is
+                ' reset, so the menu counts no screen as open.
+                Me.Controls.RemoveAt(Me.Controls.Count - 1)
                 currentFormID = FormID.None
                 Exit Sub
             Catch ex As Exception
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowErrorDialog(ex)
                 Me.Cursor = Cursors.Default
-                Me.UpdateMenu()
+                Me.Controls.RemoveAt(Me.Controls.Count - 1)
                 currentFormID = FormID.None
                 Exit Sub
             End Try
@@ -166,7 +166,6 @@ Partial Public Class MenuForm
         Dim frm As SelectJigyosyoForm = New SelectJigyosyoForm
         Dim dgRes As DialogResult
         dgRes = frm.ShowDialog(Me)
-        Me.Cursor = Cursors.Default
 
         If dgRes = Windows.Forms.DialogResult.OK Then
             UpdateTitle()
@@ -253,7 +252,6 @@ Partial Public Class MenuForm
 
         Dim backupForm As UI.Maintenance.BackupRestoreForm = New UI.Maintenance.BackupRestoreForm()
         backupForm.ShowBackupDialog(Me)
-        Me.Cursor = Cursors.Default
 
     End Sub
 #End Region
@@ -265,7 +263,6 @@ Partial Public Class MenuForm
 
         Dim backupForm As UI.Maintenance.BackupRestoreForm = New UI.Maintenance.BackupRestoreForm()
         backupForm.ShowRestoreDialog(Me)
-        Me.Cursor = Cursors.Default
 
     End Sub
 #End Region
@@ -454,8 +451,6 @@ Partial Public Class MenuForm
     Private Sub ExecuteDenso(ByVal densoAppPath As String)
         Try
             System.Diagnostics.Process.Start(densoAppPath).EnableRaisingEvents = True
-            ' The menu stays open beside the started program, so no screen counts as open.
-            currentFormID = FormID.None
         Catch ex As Exception
             Util.Logger.LogUtil.WriteLog(ex, densoAppPath)
             MessageBoxViewer.ShowDialog("EKE001")

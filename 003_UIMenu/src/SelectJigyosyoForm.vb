@@ -14,6 +14,8 @@ Public Class SelectJigyosyoForm
     End Sub
 
     Private Sub SelectJigyosyoForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        'メニューの砂時計を戻す(SupportForm と同じ)
+        Me.Owner.Cursor = Cursors.Default
         Dim lastLoginNo As String = Util.Info.ApplicationInfo.GetInstance().GetLastLoginNo()
         offices = New Controller.Menu.MenuController().GetCanLoginOffices()
         For i As Integer = 0 To offices.Count - 1

@@ -8,7 +8,6 @@ Imports CustomControl
 Imports DAO
 Imports UI
 Imports UI.Ledger
-Imports Util.Resource
 
 ''' <summary>
 ''' 保険者台帳(UI.Ledger.InsuranceLedgerControl)の仕事を、メニューと同じ開き方で画面から行う
@@ -20,12 +19,11 @@ Public Class InsuranceLedgerTest
     Private ReadOnly controller As New InsuranceLedgerController()
 
     Private Function C(Of T As Control)(ByVal name As String) As T
-        Return DirectCast(screen.Controls.Find(name, True)(0), T)
+        Return MenuScreensTest.Find(Of T)(screen, name)
     End Function
 
     Private Shared Function Message(ByVal code As String, ByVal ParamArray args() As String) As String
-        Dim text As String = UIMessageResource.GetInstance().GetUIMessage(code).GetMessage()
-        Return If(args.Length = 0, text, String.Format(text, args))
+        Return MenuScreensTest.Message(code, args)
     End Function
 
     ''' <summary>新しいデータベースに保険者を登録し(district: 地域区分、空なら無し)、画面を開く</summary>

@@ -51,8 +51,9 @@ Public Class MenuScreensTest
         show()
     End Sub
 
-    Public Shared Function Message(ByVal code As String) As String
-        Return Util.Resource.UIMessageResource.GetInstance().GetUIMessage(code).GetMessage()
+    Public Shared Function Message(ByVal code As String, ByVal ParamArray args() As String) As String
+        Dim text As String = Util.Resource.UIMessageResource.GetInstance().GetUIMessage(code).GetMessage()
+        Return If(args.Length = 0, text, String.Format(text, args))
     End Function
 
     Private Shared Function CountOffices() As Long

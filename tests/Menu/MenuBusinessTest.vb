@@ -86,7 +86,7 @@ Partial Public Class MenuTest
         Exec("UPDATE TrialLimit SET ManageTsdYmd = '20270331'")
         Exec("INSERT INTO UnitMaster VALUES ('1', '111111', '202404', 100)")
         Exec("INSERT INTO TrialUnitMaster VALUES ('1', '111111', '202704', 120), ('1', '222222', '202704', 50)")
-        Exec("INSERT INTO UnitMasterImport VALUES ('1', '202404', '20240315'), ('9', '202704', '20270201')")
+        Exec("INSERT INTO UnitMasterImport VALUES ('1', '202404'), ('9', '202704')")
         Assert.True(mc.IsRegisteredServiceMaster())
         Dim form As New MasterMenuForm()
         form.Show()

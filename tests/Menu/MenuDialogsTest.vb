@@ -9,7 +9,7 @@ Imports Util.Info
 Public Class MenuDialogsTest
 
     Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-        Return DirectCast(form.Controls.Find(name, True)(0), T)
+        Return MenuScreensTest.Find(Of T)(form, name)
     End Function
 
     ''' <summary>MenuManager.Main と同じ読み方で kaigo_l_v.ini [Setting] の値を読む</summary>

@@ -11,11 +11,11 @@ Imports Util.Info
 Public Class MenuTest
 
     Private Shared Function C(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-        Return DirectCast(form.Controls.Find(name, True)(0), T)
+        Return MenuScreensTest.Find(Of T)(form, name)
     End Function
 
     Private Shared Function Msg(ByVal code As String, ByVal ParamArray args() As String) As String
-        Return String.Format(Util.Resource.UIMessageResource.GetInstance().GetUIMessage(code).GetMessage(), args)
+        Return MenuScreensTest.Message(code, args)
     End Function
 
     ''' <summary>ボタンを押し、出たメッセージ(答えは answers)を返す</summary>

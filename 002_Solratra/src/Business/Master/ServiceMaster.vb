@@ -58,9 +58,9 @@ Namespace Business.Master
             Dim masters As New ArrayList()
             Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
                 Using reader As IDataReader = DbCommandUtil.CreateCommand(conn,
-                        "SELECT DistrictTypeCode, StartMonth, PayrollTypeKubun, PayrollTypeCode, PayrollTypeName, UnitPrice FROM AreaPriceMaster " & condition, values).ExecuteReader()
+                        "SELECT PayrollTypeCode, PayrollTypeName, UnitPrice FROM AreaPriceMaster " & condition, values).ExecuteReader()
                     While reader.Read()
-                        masters.Add(New AreaPriceMaster(reader.GetString(0), reader.GetString(1), reader.GetString(2), reader.GetString(3), reader.GetString(4), reader.GetInt32(5)))
+                        masters.Add(New AreaPriceMaster(reader.GetString(0), reader.GetString(1), reader.GetInt32(2)))
                     End While
                 End Using
             End Using

@@ -35,6 +35,11 @@ Namespace UI.Maintenance
             Return Me.ShowDialog(owner)
         End Function
 
+        Private Sub BackupRestoreForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+            'メニューの砂時計を戻す(SupportForm と同じ)
+            Me.Owner.Cursor = Cursors.Default
+        End Sub
+
         Private Sub btn_Browse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Browse.Click
             If isRestore Then
                 Using dialog As New OpenFileDialog()
