@@ -20,4 +20,15 @@ Public Class TestDatabase
         Return folder
     End Function
 
+    ''' <summary>Waits up to 20 seconds for cups-pdf to write a PDF into the printing user's home (from /etc/passwd, as cups-pdf takes it).</summary>
+    Public Shared Function PrintedSince(started As DateTime) As Boolean
+        Dim entry As String = Array.Find(File.ReadAllLines("/etc/passwd"), Function(l) l.StartsWith(Environment.UserName & ":"))
+        Dim folder As String = Path.Combine(entry.Split(":"c)(5), "PDF")
+        For i As Integer = 1 To 40
+            If Directory.Exists(folder) AndAlso Array.Exists(Directory.GetFiles(folder, "*.pdf"), Function(f) File.GetLastWriteTime(f) >= started) Then Return True
+            Threading.Thread.Sleep(500)
+        Next
+        Return False
+    End Function
+
 End Class

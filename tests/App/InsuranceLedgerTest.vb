@@ -332,16 +332,9 @@ Public Class InsuranceLedgerTest
     Public Sub LedgerSheetPrintsToTheDefaultPrinter()
         Open({"131016", "201504", "千代田区", "01"})
         Pick(0)
-        Dim pdfFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim started As DateTime = DateTime.Now.AddSeconds(-1)
         Assert.Empty(Toolbar(6))
-        Dim printed As Boolean = False
-        For i As Integer = 1 To 40
-            printed = Directory.Exists(pdfFolder) AndAlso Array.Exists(Directory.GetFiles(pdfFolder, "*.pdf"), Function(f) File.GetLastWriteTime(f) >= started)
-            If printed Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
-        Assert.True(printed)
+        Assert.True(TestDatabase.PrintedSince(started))
         CloseScreen()
     End Sub
 

@@ -142,7 +142,6 @@ Partial Public Class MenuTest
     <Fact>
     Public Sub SupportFormPrintsTheInquirySheetAndLogsAreGathered()
         NewStart()
-        Dim pdf As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim started As DateTime = DateTime.Now.AddSeconds(-1)
         Dim owner As New Form()
         owner.Show()
@@ -152,13 +151,7 @@ Partial Public Class MenuTest
                                   End Sub)
         Call New SupportForm().ShowDialog(owner)
         owner.Dispose()
-        Dim printed As Boolean = False
-        For i As Integer = 1 To 40
-            printed = Directory.Exists(pdf) AndAlso Array.Exists(Directory.GetFiles(pdf, "*.pdf"), Function(f) File.GetLastWriteTime(f) >= started)
-            If printed Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
-        Assert.True(printed)
+        Assert.True(TestDatabase.PrintedSince(started))
 
         ' ログの採取(保存先を選ぶ画面は操作できないので、btn_LogFile と同じ順に LogArchive を呼ぶ)
         Util.Logger.LogUtil.WriteLog(New Exception("test"))
