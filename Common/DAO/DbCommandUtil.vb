@@ -24,5 +24,20 @@ Namespace DAO
             Return command
         End Function
 
+        ''' <summary>接続を開いて実行する</summary>
+        Public Shared Sub ExecuteNonQuery(ByVal sql As String, ByVal ParamArray values() As Object)
+            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
+                CreateCommand(conn, sql, values).ExecuteNonQuery()
+            End Using
+        End Sub
+
+        ''' <summary>接続を開いて最初の値を返す(行がないか NULL なら Nothing)</summary>
+        Public Shared Function ExecuteScalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
+                Dim value As Object = CreateCommand(conn, sql, values).ExecuteScalar()
+                Return If(IsDBNull(value), Nothing, value)
+            End Using
+        End Function
+
     End Class
 End Namespace

@@ -27,9 +27,7 @@ Namespace Business.Maintenance
 
         ''' <summary>データベースを適正化(VACUUM)し、実行日を記録する</summary>
         Public Sub OptimizeMDB()
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                DbCommandUtil.CreateCommand(conn, "VACUUM").ExecuteNonQuery()
-            End Using
+            DbCommandUtil.ExecuteNonQuery("VACUUM")
             ApplicationInfo.GetInstance().SetLastOptimizationDate(Util.DateUtil.ToDominicalDate(DateTime.Now))
         End Sub
 
@@ -181,33 +179,25 @@ Namespace Business.Maintenance
         End Function
 
         Public Sub UpdateInsuranceLedgerUse(ByVal limit As String)
-            UpdateTrialLimit("UPDATE TrialLimit SET InsuranceLedgerUse = ? WHERE Id = 1", limit)
+            DbCommandUtil.ExecuteNonQuery("UPDATE TrialLimit SET InsuranceLedgerUse = ? WHERE Id = 1", limit)
         End Sub
 
         Public Sub UpdateOfficeLedgerUse(ByVal limit As String)
-            UpdateTrialLimit("UPDATE TrialLimit SET OfficeLedgerUse = ? WHERE Id = 1", limit)
+            DbCommandUtil.ExecuteNonQuery("UPDATE TrialLimit SET OfficeLedgerUse = ? WHERE Id = 1", limit)
         End Sub
 
         Public Sub UpdateMasterUse(ByVal limit As String)
-            UpdateTrialLimit("UPDATE TrialLimit SET MasterUse = ? WHERE Id = 1", limit)
+            DbCommandUtil.ExecuteNonQuery("UPDATE TrialLimit SET MasterUse = ? WHERE Id = 1", limit)
         End Sub
 
         Public Sub UpdateOfficeLedgerUseAndMasterUse(ByVal limit As String)
-            UpdateTrialLimit("UPDATE TrialLimit SET OfficeLedgerUse = ?, MasterUse = ? WHERE Id = 1", limit, limit)
+            DbCommandUtil.ExecuteNonQuery("UPDATE TrialLimit SET OfficeLedgerUse = ?, MasterUse = ? WHERE Id = 1", limit, limit)
         End Sub
 
         Private Function GetTrialLimitValue(ByVal column As String) As String
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                Dim value As Object = DbCommandUtil.CreateCommand(conn, "SELECT " & column & " FROM TrialLimit WHERE Id = 1").ExecuteScalar()
-                Return If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
-            End Using
+            Dim value As Object = DbCommandUtil.ExecuteScalar("SELECT " & column & " FROM TrialLimit WHERE Id = 1")
+            Return If(value Is Nothing, "", CStr(value))
         End Function
-
-        Private Sub UpdateTrialLimit(ByVal sql As String, ByVal ParamArray values() As Object)
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                DbCommandUtil.CreateCommand(conn, sql, values).ExecuteNonQuery()
-            End Using
-        End Sub
 
 #End Region
 

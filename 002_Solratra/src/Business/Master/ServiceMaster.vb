@@ -18,9 +18,7 @@ Namespace Business.Master
 
         ''' <summary>介護サービスの単位数マスタが1件以上あるか</summary>
         Public Function IsRegisteredServiceMaster() As Boolean
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                Return CInt(DbCommandUtil.CreateCommand(conn, "SELECT COUNT(*) FROM UnitMaster WHERE Kind = '1'").ExecuteScalar()) > 0
-            End Using
+            Return CInt(DbCommandUtil.ExecuteScalar("SELECT COUNT(*) FROM UnitMaster WHERE Kind = '1'")) > 0
         End Function
 
         ''' <summary>サービス種類(Business.Master.TO.ServiceKind)の一覧。コード順</summary>

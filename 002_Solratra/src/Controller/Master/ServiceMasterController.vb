@@ -22,12 +22,12 @@ Namespace Controller.Master
         ''' 試用版の版以降の介護給付費単位数表標準マスタを取り込んだか。試用版がなければ切り替えるものがないので True
         ''' </summary>
         Public Function IsSeikiMasterTorigomi() As Boolean
-            Return CInt(Scalar("SELECT NOT EXISTS (SELECT * FROM UnitMasterImport WHERE Kind = '9') OR EXISTS (SELECT * FROM UnitMasterImport s, UnitMasterImport t WHERE s.Kind = '1' AND t.Kind = '9' AND s.Version >= t.Version)")) = 1
+            Return CInt(DbCommandUtil.ExecuteScalar("SELECT NOT EXISTS (SELECT * FROM UnitMasterImport WHERE Kind = '9') OR EXISTS (SELECT * FROM UnitMasterImport s, UnitMasterImport t WHERE s.Kind = '1' AND t.Kind = '9' AND s.Version >= t.Version)")) = 1
         End Function
 
         ''' <summary>試用版単位数マスタを有効にしているか</summary>
         Public Function IsImportedForTry() As Boolean
-            Return CInt(Scalar("SELECT TrialInUse FROM TrialLimit WHERE Id = 1")) = 1
+            Return CInt(DbCommandUtil.ExecuteScalar("SELECT TrialInUse FROM TrialLimit WHERE Id = 1")) = 1
         End Function
 
         Public Function IsImportedForTry2() As Boolean
@@ -37,12 +37,12 @@ Namespace Controller.Master
         ''' <summary>マスタを取り込んだか</summary>
         ''' <param name="isCareService">True: 介護給付費単位数表標準マスタ、False: 特定診療マスタ</param>
         Public Function IsImported(ByVal isCareService As Boolean) As Boolean
-            Return CInt(Scalar("SELECT COUNT(*) FROM UnitMasterImport WHERE Kind = ?", If(isCareService, "1", "2"))) > 0
+            Return CInt(DbCommandUtil.ExecuteScalar("SELECT COUNT(*) FROM UnitMasterImport WHERE Kind = ?", If(isCareService, "1", "2"))) > 0
         End Function
 
         ''' <summary>取り込んだ介護給付費単位数表標準マスタの版(yyyyMM。なければ空文字)</summary>
         Public Function GetImportedDateOfCareService() As String
-            Dim value As Object = Scalar("SELECT Version FROM UnitMasterImport WHERE Kind = '1'")
+            Dim value As Object = DbCommandUtil.ExecuteScalar("SELECT Version FROM UnitMasterImport WHERE Kind = '1'")
             Return If(value Is Nothing, "", CStr(value))
         End Function
 
@@ -81,13 +81,6 @@ Namespace Controller.Master
                 Throw
             End Try
         End Sub
-
-        Friend Shared Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                Dim value As Object = DbCommandUtil.CreateCommand(conn, sql, values).ExecuteScalar()
-                Return If(IsDBNull(value), Nothing, value)
-            End Using
-        End Function
 
     End Class
 End Namespace

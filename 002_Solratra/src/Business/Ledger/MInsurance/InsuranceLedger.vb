@@ -73,9 +73,7 @@ Namespace Business.Ledger.MInsurance
 
         ''' <summary>保険者の件数</summary>
         Public Function GetInsuranceCount() As Integer
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                Return CInt(DbCommandUtil.CreateCommand(conn, "SELECT COUNT(*) FROM Insurance").ExecuteScalar())
-            End Using
+            Return CInt(DbCommandUtil.ExecuteScalar("SELECT COUNT(*) FROM Insurance"))
         End Function
 
         ''' <summary>保険者の地域単価(InsuranceDistrictCost。新しい期間から)</summary>

@@ -17,9 +17,7 @@ Namespace Business.Ledger.MUser
         End Sub
 
         Private Function Count(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                Return CInt(DbCommandUtil.CreateCommand(conn, sql, values).ExecuteScalar())
-            End Using
+            Return CInt(DbCommandUtil.ExecuteScalar(sql, values))
         End Function
 
         ''' <summary>ログイン事業所の利用者数(ログインしていなければ 0)</summary>
@@ -52,12 +50,6 @@ Namespace Business.Ledger.MUser
             Return office.GetOfficeNo()
         End Function
 
-        Private Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
-            Using conn As IDbConnection = ConnectionFactory.GetOpenConnection()
-                DbCommandUtil.CreateCommand(conn, sql, values).ExecuteNonQuery()
-            End Using
-        End Sub
-
         ''' <summary>ログイン事業所の利用者の一覧(利用者番号順)</summary>
         Public Function GetUsers() As IList
             Dim users As New ArrayList()
@@ -73,17 +65,17 @@ Namespace Business.Ledger.MUser
         End Function
 
         Public Sub RegistUser(ByVal user As Business.Ledger.MUser.TO.User)
-            Execute("INSERT INTO Users (OfficeNo, UserNo, UserName, InsuranceNo) VALUES (?, ?, ?, ?)", _
+            DbCommandUtil.ExecuteNonQuery("INSERT INTO Users (OfficeNo, UserNo, UserName, InsuranceNo) VALUES (?, ?, ?, ?)", _
                 GetLoginOfficeNo(), user.GetUserNo(), user.GetUserName(), user.GetInsuranceNo())
         End Sub
 
         Public Sub ModifyUser(ByVal user As Business.Ledger.MUser.TO.User)
-            Execute("UPDATE Users SET UserName = ?, InsuranceNo = ? WHERE OfficeNo = ? AND UserNo = ?", _
+            DbCommandUtil.ExecuteNonQuery("UPDATE Users SET UserName = ?, InsuranceNo = ? WHERE OfficeNo = ? AND UserNo = ?", _
                 user.GetUserName(), user.GetInsuranceNo(), GetLoginOfficeNo(), user.GetUserNo())
         End Sub
 
         Public Sub RemoveUser(ByVal user As Business.Ledger.MUser.TO.User)
-            Execute("DELETE FROM Users WHERE OfficeNo = ? AND UserNo = ?", GetLoginOfficeNo(), user.GetUserNo())
+            DbCommandUtil.ExecuteNonQuery("DELETE FROM Users WHERE OfficeNo = ? AND UserNo = ?", GetLoginOfficeNo(), user.GetUserNo())
         End Sub
 
 #End Region
