@@ -12,9 +12,13 @@ cp -r 003_UIMenu/src/bin/Debug/. run/Kaigo_L/Application/
 # The transmission program beside the menu (kaigo_l.ini DensoApp) is the host stand-in.
 mkdir -p run/Kaigo_D/Application
 cp -n stubs/host/hostlog run/Kaigo_D/Application/Kaigo_D.exe
+# The insurer ledger's page opener (kaigo_l.ini Browser) is the host stand-in, unless one is set:
+# Mono cannot hand a page file to the system's default browser.
+ini=run/Kaigo_L/Application/kaigo_l.ini
+grep -q '^Browser=' "$ini" || sed -i "/^\[Setting\]/a Browser=$PWD/stubs/host/iexplore.exe,Internet Explorer" "$ini"
 
 # Printing goes to the default printer: cups-pdf writes a PDF.
-if ! lpstat -r >/dev/null 2>&1; then
+if ! lpstat -r 2>/dev/null | grep -q 'is running'; then
     (cupsd || /usr/sbin/cupsd) >/dev/null 2>&1 || true
 fi
 

@@ -5,6 +5,9 @@ Public Class ChangePassWordForm
     Public Sub New()
         MyBase.New
         InitializeComponent()
+        ' Mono closes a modal form as soon as a button sets its DialogResult, before the Click
+        ' handler has checked the input, so the action button sets none and closes on success.
+        btn_Action.DialogResult = Windows.Forms.DialogResult.None
     End Sub
 
     Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
@@ -28,8 +31,7 @@ Public Class ChangePassWordForm
             If Not ex.GetControl Is Nothing Then
                 ex.GetControl.Focus()
             End If
-            ' The action button is set to DialogResult.OK in the designer, so resetting it here
-            ' keeps the dialog open after a rejected input.
+            ' The form's DialogResult is reset so the dialog stays open after a rejected input.
             Me.DialogResult = Windows.Forms.DialogResult.None
         Catch ex As Exception
             MessageBoxViewer.ShowErrorDialog(ex)

@@ -241,7 +241,7 @@ Partial Public Class MDBUpdateForm
             Dim menuController As New MenuController()
             'MDB更新
             menuController.UpdateMDB()
-            ' Invoke runs DoTimeLimitCheck on the UI thread because it hides the form and shows
+            ' Invoke runs DoTimeLimitCheck on the UI thread because it closes the form and shows
             ' dialogs. It is reached only when UpdateMDB did not throw.
             Invoke(New myDelegate(AddressOf DoTimeLimitCheck))
         Catch ex As Exception
@@ -262,16 +262,16 @@ Partial Public Class MDBUpdateForm
         Dim id As Integer = menuController.DoTimeLimitCheck()
         ' Zero means the remaining period has run out (IKI019), and a positive value means some
         ' period remains (IKI020). For a negative value no message is shown and the form stays
-        ' visible.
+        ' visible. Closing, not hiding, ends the modal dialog also under Mono.
         If id = 0 Then
-            Me.Hide()
+            Me.Close()
             '残り期間が０まで来た時
             If MessageBoxViewer.ShowDialog("IKI019", args) = Windows.Forms.DialogResult.OK Then
                 Me.ActiveControl = btn_Exit
             End If
         ElseIf id > 0 Then
             '残り期間がある時
-            Me.Hide()
+            Me.Close()
             If MessageBoxViewer.ShowDialog("IKI020", args) = Windows.Forms.DialogResult.OK Then
                 Me.ActiveControl = btn_Exit
             End If

@@ -154,6 +154,9 @@ Partial Public Class MenuForm
     Private Sub mnu_ChangePassWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_ChangePassWord.Click
         Dim frm As ChangePassWordForm = New ChangePassWordForm
         frm.ShowDialog(Me)
+        ' Under Mono a dialog with an owner left to the finalizer lays out its owner from the
+        ' finalizer thread and crashes, so each dialog with text boxes is disposed at once.
+        frm.Dispose()
     End Sub
 #End Region
 
@@ -252,6 +255,7 @@ Partial Public Class MenuForm
 
         Dim backupForm As UI.Maintenance.BackupRestoreForm = New UI.Maintenance.BackupRestoreForm()
         backupForm.ShowBackupDialog(Me)
+        backupForm.Dispose()
 
     End Sub
 #End Region
@@ -263,6 +267,7 @@ Partial Public Class MenuForm
 
         Dim backupForm As UI.Maintenance.BackupRestoreForm = New UI.Maintenance.BackupRestoreForm()
         backupForm.ShowRestoreDialog(Me)
+        backupForm.Dispose()
 
     End Sub
 #End Region

@@ -36,14 +36,21 @@ Public Class LedgerScreensTest
         Dim list As ListBox = Find(Of ListBox)(screen, "lst_Office")
         Assert.Equal(no & "　テスト事業所", list.SelectedItem)
 
-        ' 変更: 名前と種別を変え、サービスを増やす
+        ' 変更: 名前と種別を変え、社会福祉法人軽減を付け、サービスを増やす
+        Assert.False(office.IsSocialWelfareReduction())
         Find(Of TextBox)(screen, "txt_OfficeName").Text = "変更後"
         Find(Of ComboBox)(screen, "cmb_OfficeKind").SelectedIndex = 2
+        Find(Of CheckBox)(screen, "chk_SocialWelfareReduction").Checked = True
         Find(Of DataGridView)(screen, "grd_Service").Rows.Add("11", "202404", "202503", "")
         Find(Of Button)(screen, "btn_Regist").PerformClick()
         office = OfficeLedger.GetInstance().GetOffice(no)
         Assert.Equal("変更後", office.GetOfficeName())
         Assert.Equal("3", office.GetOfficeKind())
+        Assert.True(office.IsSocialWelfareReduction())
+        Find(Of Button)(screen, "btn_New").PerformClick()
+        Assert.False(Find(Of CheckBox)(screen, "chk_SocialWelfareReduction").Checked)
+        list.SelectedIndex = 0
+        Assert.True(Find(Of CheckBox)(screen, "chk_SocialWelfareReduction").Checked)
         Assert.Equal(2, office.GetOfficeServices().Count)
         Assert.Equal("999999", OfficeLedger.GetInstance().GetOfficeService(no, "43", "202404").GetEndMonth())
 

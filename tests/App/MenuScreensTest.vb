@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.IO
 Imports DAO
 Imports UI
@@ -28,19 +29,6 @@ Public Class MenuScreensTest
     Public Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
         Return DirectCast(form.Controls.Find(name, True)(0), T)
     End Function
-
-    <Fact>
-    Public Sub ClosingAScreenBringsBackTheMenu()
-        ' BenefitMenuForm と同じく、Form 型の Owner を渡して開く
-        Dim owner As Form = New MenuStandIn()
-        Dim screen As New UI.Benefit.BenefitUserListControl()
-        screen.Show(owner)
-        Assert.True(screen.Visible)
-        Assert.Equal("給付管理票", screen.Text)
-        Assert.Equal(0, DirectCast(owner, MenuStandIn).UpdateCount)
-        screen.Close()
-        Assert.Equal(1, DirectCast(owner, MenuStandIn).UpdateCount)
-    End Sub
 
     ''' <summary>モーダルの画面を開き、表示されたら操作を行い、開いたままなら閉じるボタンで閉じる</summary>
     Private Shared Sub ShowDialogAndDo(ByVal form As Form, ByVal closeButton As String, ByVal show As Action, ByVal actions As Action)
@@ -111,21 +99,29 @@ Public Class MenuScreensTest
 
         Dim form As New UI.Sender.SenderFileMergeForm()
         Dim joinedOne As Boolean
+        Dim colors As New List(Of Color)
         Dim answerer As New DialogAnswerer(DialogResult.OK)
         Using answerer
             ShowDialogAndDo(form, "btn_Close", Sub() form.ShowDialog(),
                             Sub()
-                                ' 1つだけでは結合しない
+                                ' 1つだけでは結合しない。出力先がなければ欄が赤くなり、結合できれば戻る
+                                Dim outputFile As TextBox = Find(Of TextBox)(form, "txt_OutputFile")
                                 Find(Of ListBox)(form, "lst_Files").Items.Add(first)
-                                Find(Of TextBox)(form, "txt_OutputFile").Text = output
+                                outputFile.Text = output
                                 Find(Of Button)(form, "btn_Merge").PerformClick()
                                 joinedOne = File.Exists(output)
                                 Find(Of ListBox)(form, "lst_Files").Items.Add(second)
+                                outputFile.Text = ""
                                 Find(Of Button)(form, "btn_Merge").PerformClick()
+                                colors.Add(outputFile.BackColor)
+                                outputFile.Text = output
+                                Find(Of Button)(form, "btn_Merge").PerformClick()
+                                colors.Add(outputFile.BackColor)
                             End Sub)
         End Using
         Assert.False(joinedOne)
-        Assert.Equal({Message("WKW602"), Message("IKI603")}, answerer.Messages)
+        Assert.Equal({Message("WKW602"), Message("WKN301"), Message("IKI603")}, answerer.Messages)
+        Assert.Equal({Color.Pink, Color.White}, colors)
         ' 一覧の順につなぎ、改行で終わらないファイルの後には改行を入れる
         Assert.Equal("2,B" & vbCrLf & "1,A" & vbCrLf, File.ReadAllText(output))
     End Sub

@@ -46,6 +46,9 @@ Public Class MenuTest
         File.WriteAllText(Path.Combine(Application.StartupPath, "kaigo_l_v.ini"), "[Setting]" & vbLf & "NoticeFlag=" & noticeFlag & vbLf)
         Dim noticeFile As String = Path.Combine(Path.GetDirectoryName(Application.StartupPath), "TestHost", "Guide", "Notice", "Notice.txt")
         Directory.CreateDirectory(Path.GetDirectoryName(noticeFile))
+        ' The menu reads the notice with a StreamReader it leaves to the finalizer, which holds the file.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         File.WriteAllText(noticeFile, NOTICE)
         OfficeLedger.GetInstance().SetLoginOffice("")
         For Each form As MenuForm In Application.OpenForms.OfType(Of MenuForm)().ToList()
@@ -256,19 +259,26 @@ Public Class MenuTest
         ledger.Close()
         Assert.True(form.Visible)
 
-        ' パスワード変更: 今のパスワードが違えば WKW007、合えば確かめて替える
+        ' パスワード変更: 今のパスワードが違えば WKW007 で欄が赤くなり画面に残る。合えば確かめて替え、閉じる
         Call New LoginController().SetPassword("password1")
         Dim messages As New List(Of String)
+        Dim states As New List(Of Boolean)
         WhenShown(Of ChangePassWordForm)(Sub(f)
                                              C(Of TextBox)(f, "ied_Password1").Text = "password9"
                                              C(Of TextBox)(f, "ied_Password2").Text = "newpass22"
                                              C(Of TextBox)(f, "ied_Password3").Text = "newpass22"
                                              messages.Add(Press(f, "btn_Action"))
-                                             C(Of TextBox)(f, "ied_Password1").Text = "password1"
-                                             messages.Add(Press(f, "btn_Action", DialogResult.Yes))
+                                             states.Add(C(Of TextBox)(f, "ied_Password1").BackColor = Drawing.Color.Pink)
+                                             ' 画面に残っていれば、ダイアログのループが次に回ったときにまだ開いている
+                                             WhenShown(Of ChangePassWordForm)(Sub(g)
+                                                                                  C(Of TextBox)(g, "ied_Password1").Text = "password1"
+                                                                                  messages.Add(Press(g, "btn_Action", DialogResult.Yes))
+                                                                                  states.Add(g.Visible)
+                                                                              End Sub)
                                          End Sub)
         MenuItem(form, "mnu_ChangePassWord")
         Assert.Equal({Msg("WKW007"), Msg("QKC006")}, messages)
+        Assert.Equal({True, False}, states)
         Call New LoginController().Authenticate("newpass22")
         form.Dispose()
     End Sub
@@ -332,6 +342,78 @@ Public Class MenuTest
         Assert.Equal({"", Msg("IKI019", japanese(0)), Msg("IKI020", japanese(-3)), ""},
                      {check("", ""), check(ymd(0), ymd(0)), check(ymd(-3), ymd(0)), check(ymd(1), ymd(-1))})
         Assert.Equal(1, cautions)
+        form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TrialUpdateClosesTheUpdateWindowAndGivesBackTheMenu()
+        ' 試用期間中の起動時の MDB 更新: 残り期間を知らせると更新の画面は閉じ、メニューは使える
+        Dim folder As String = NewStart()
+        File.AppendAllText(TestDatabase.IniFile, "Update=" & folder & vbLf & "[Setting]" & vbLf & "Download=false" & vbLf)
+        File.WriteAllText(Path.Combine(folder, "Kaigo_L_Update.xml"), "<Kaigo_L_Update><Sql id=""t2"">CREATE TABLE TrialUpdateTest (A)</Sql></Kaigo_L_Update>")
+        Dim tsd As String = DateTime.Today.AddDays(10).ToString("yyyyMMdd")
+        Using conn As IDbConnection = DAO.ConnectionFactory.GetOpenConnection()
+            DAO.DbCommandUtil.CreateCommand(conn, "UPDATE TrialLimit SET TsdYmd = ?, ManageTsdYmd = ?", tsd, tsd).ExecuteNonQuery()
+        End Using
+        Dim form As New MenuForm()
+        form.Show()
+        SkipSerialNo()
+        Using answerer As New DialogAnswerer()
+            form.InitializeApplication()
+            ' 更新の画面とメニューがそれぞれ知らせる
+            Dim notice As String = Msg("IKI019", Util.DateUtil.ToJapaneseDate(tsd))
+            Assert.Equal({notice, notice}, answerer.Messages)
+        End Using
+        Assert.True(form.Enabled)
+        Assert.False(New MenuController().CanUpdateMDB())
+        form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ClosedDialogsAreDisposedSoNoFinalizerLaysOutTheirOwner()
+        ' Mono では、閉じて捨てたダイアログを終了処理スレッドが片付けるときにオーナーを並べ直し、落ちる
+        Dim a As String = Nothing, b As String = Nothing
+        OpenMenu(a, b)
+        Dim form As MenuForm = Menu()
+        Dim dialogs As New List(Of Form)
+        Dim closeWith = Sub(dialog As Form, button As String)
+                            dialogs.Add(dialog)
+                            C(Of Button)(dialog, button).PerformClick()
+                        End Sub
+        For Each item As String In {"mnu_BackUp", "mnu_Restore"}
+            WhenShown(Of UI.Maintenance.BackupRestoreForm)(Sub(f) closeWith(f, "btn_Cancel"))
+            MenuItem(form, item)
+        Next
+        WhenShown(Of ChangePassWordForm)(Sub(f) closeWith(f, "btn_Cancel"))
+        MenuItem(form, "mnu_ChangePassWord")
+
+        ' 保険者台帳のサービス限度額(台帳メニューと同じ開き方)
+        Dim controller As New Controller.Ledger.InsuranceLedgerController()
+        Dim insurance As New Business.Ledger.MInsurance.TO.Insurance()
+        insurance.SetInsuranceNo("131016")
+        insurance.SetStartMonth("201910")
+        insurance.SetInsuranceName("千代田区")
+        insurance.SetDistrictTypeCode("01")
+        insurance.SetInsuranceAreaPriceList(controller.GetMaxInsuranceAreaPrice("01", "999999"))
+        controller.RegistInsurance(insurance)
+        Dim ledger As New UI.Ledger.InsuranceLedgerControl()
+        ledger.Show(form, New UI.CommonInfo(), form)
+        C(Of CustomControl.CustomCmbBoxListView)(ledger, "icmb_Insurer").Controls.OfType(Of Button)().First().PerformClick()
+        Application.DoEvents()
+        ledger.Controls.OfType(Of ListView)().First().Items(0).Selected = True
+        C(Of DataGridView)(ledger, "spr_ServiceList").CurrentCell = C(Of DataGridView)(ledger, "spr_ServiceList").Rows(0).Cells(0)
+        WhenShown(Of UI.Ledger.InsuranceServiceInfoForm)(Sub(f) closeWith(f, "btn_Cancel"))
+        C(Of Button)(ledger, "btn_Shusei").PerformClick()
+        Using answerer As New DialogAnswerer(DialogResult.Yes)
+            ledger.Close()
+        End Using
+
+        Assert.Equal({True, True, True, True}, dialogs.Select(Function(dialog) dialog.IsDisposed))
+        dialogs.Clear()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Application.DoEvents()
+        Assert.True(form.Visible)
         form.Dispose()
     End Sub
 

@@ -314,6 +314,8 @@ Partial Public Class InsuranceLedgerControl
 
             Me.spr_ServiceList.FirstDisplayedScrollingRowIndex = index
         End If
+        ' Disposed at once: under Mono a dialog with an owner left to the finalizer crashes there.
+        serviceInfoForm.Dispose()
     End Sub
 
 

@@ -49,6 +49,7 @@ Namespace UI.Ledger
                 txt_OfficeNo.ReadOnly = True
                 txt_OfficeName.Text = currentOffice.GetOfficeName()
                 cmb_OfficeKind.SelectedIndex = CInt(currentOffice.GetOfficeKind()) - 1
+                chk_SocialWelfareReduction.Checked = currentOffice.IsSocialWelfareReduction()
                 grd_Service.Rows.Clear()
                 For Each service As OfficeService In currentOffice.GetOfficeServices()
                     grd_Service.Rows.Add(service.GetServiceKindCode(), service.GetStartMonth(), service.GetEndMonth(), service.GetSyogukaizen())
@@ -66,6 +67,7 @@ Namespace UI.Ledger
             txt_OfficeNo.ReadOnly = False
             txt_OfficeName.Text = String.Empty
             cmb_OfficeKind.SelectedIndex = 0
+            chk_SocialWelfareReduction.Checked = False
             grd_Service.Rows.Clear()
             btn_Delete.Enabled = False
         End Sub
@@ -86,6 +88,7 @@ Namespace UI.Ledger
                     office.SetOfficeKind(kind)
                     office.GetOfficeServices().Clear()
                 End If
+                office.SetSocialWelfareReduction(chk_SocialWelfareReduction.Checked)
                 For Each row As DataGridViewRow In grd_Service.Rows
                     Dim code As String = Convert.ToString(row.Cells(0).Value)
                     If row.IsNewRow OrElse code = String.Empty Then
@@ -136,6 +139,7 @@ Namespace UI.Ledger
             Me.txt_OfficeName = New System.Windows.Forms.TextBox()
             Me.lbl_OfficeKind = New System.Windows.Forms.Label()
             Me.cmb_OfficeKind = New System.Windows.Forms.ComboBox()
+            Me.chk_SocialWelfareReduction = New System.Windows.Forms.CheckBox()
             Me.grd_Service = New System.Windows.Forms.DataGridView()
             Me.btn_New = New System.Windows.Forms.Button()
             Me.btn_Regist = New System.Windows.Forms.Button()
@@ -188,6 +192,13 @@ Namespace UI.Ledger
             Me.cmb_OfficeKind.Name = "cmb_OfficeKind"
             Me.cmb_OfficeKind.Size = New System.Drawing.Size(120, 20)
             '
+            'chk_SocialWelfareReduction
+            '
+            Me.chk_SocialWelfareReduction.AutoSize = True
+            Me.chk_SocialWelfareReduction.Location = New System.Drawing.Point(530, 70)
+            Me.chk_SocialWelfareReduction.Name = "chk_SocialWelfareReduction"
+            Me.chk_SocialWelfareReduction.Text = "社会福祉法人軽減"
+            '
             'grd_Service(サービス種類コード、開始年月、終了年月、処遇改善加算コード)
             '
             Me.grd_Service.Columns.Add("ServiceKindCode", "サービス種類")
@@ -229,7 +240,7 @@ Namespace UI.Ledger
             'OfficeLedgerControl
             '
             Me.Controls.AddRange(New Control() {Me.lst_Office, Me.lbl_OfficeNo, Me.txt_OfficeNo, Me.lbl_OfficeName, Me.txt_OfficeName, _
-                Me.lbl_OfficeKind, Me.cmb_OfficeKind, Me.grd_Service, Me.btn_New, Me.btn_Regist, Me.btn_Delete, Me.btn_Close})
+                Me.lbl_OfficeKind, Me.cmb_OfficeKind, Me.chk_SocialWelfareReduction, Me.grd_Service, Me.btn_New, Me.btn_Regist, Me.btn_Delete, Me.btn_Close})
             Me.Name = "OfficeLedgerControl"
             Me.ResumeLayout(False)
             Me.PerformLayout()
@@ -241,6 +252,7 @@ Namespace UI.Ledger
         Friend WithEvents txt_OfficeName As System.Windows.Forms.TextBox
         Friend WithEvents lbl_OfficeKind As System.Windows.Forms.Label
         Friend WithEvents cmb_OfficeKind As System.Windows.Forms.ComboBox
+        Friend WithEvents chk_SocialWelfareReduction As System.Windows.Forms.CheckBox
         Friend WithEvents grd_Service As System.Windows.Forms.DataGridView
         Friend WithEvents btn_New As System.Windows.Forms.Button
         Friend WithEvents btn_Regist As System.Windows.Forms.Button

@@ -41,6 +41,8 @@ Namespace UI.Sender
         ''' </summary>
         Private Sub btn_Merge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Merge.Click
             Try
+                ' Clears the pink left by an earlier failed check.
+                txt_OutputFile.BackColor = Color.White
                 If lst_Files.Items.Count < 2 Then
                     Throw New InvalidDataException("WKW602", lst_Files)
                 End If
