@@ -262,7 +262,8 @@ Partial Public Class MDBUpdateForm
         Dim id As Integer = menuController.DoTimeLimitCheck()
         ' Zero means the remaining period has run out (IKI019), and a positive value means some
         ' period remains (IKI020). For a negative value no message is shown and the form stays
-        ' visible. Closing, not hiding, ends the modal dialog also under Mono.
+        ' visible. The form is closed, not hidden: under Mono a hidden modal form leaves the
+        ' windows it disabled disabled.
         If id = 0 Then
             Me.Close()
             '残り期間が０まで来た時

@@ -162,6 +162,8 @@ Partial Public Class MenuForm
         If serialEntity.SerialNo Is Nothing OrElse String.Empty.Equals(serialEntity.SerialNo) Then
             Dim serialForm As New SerialNoForm()
             serialForm.ShowDialog(False)
+            ' Under Mono a dialog takes the active form as owner; left to the finalizer it crashes.
+            serialForm.Dispose()
         End If
 
         If Me.mnu_DownLoad.Checked Then
@@ -634,6 +636,7 @@ Partial Public Class MenuForm
                     '滅失対応警告フォームの表示
                     Dim limit As New Global.UI.Menu.LimitForm()
                     limit.ShowDialog()
+                    limit.Dispose()
                     '処理終了
                     Return
                 End If

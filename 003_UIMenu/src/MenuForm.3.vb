@@ -245,6 +245,7 @@ Partial Public Class MenuForm
 
         Dim frm As UI.Sender.SenderFileMergeForm = New UI.Sender.SenderFileMergeForm
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 #End Region
 

@@ -406,6 +406,7 @@ Public Class SupportForm
             ' The entity and page are reloaded however the dialog was closed, so the display
             ' always reflects what is stored now.
             serialNoForm.ShowDialog(True)
+            serialNoForm.Dispose()
 
             '再表示
 
