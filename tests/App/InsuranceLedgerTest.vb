@@ -29,6 +29,15 @@ Public Class InsuranceLedgerTest
     ''' <summary>新しいデータベースに保険者を登録し(district: 地域区分、空なら無し)、画面を開く</summary>
     Private Sub Open(ByVal ParamArray insurers()() As String)
         TestDatabase.CreateNew()
+        RegistInsurers(insurers)
+        menu = New MenuScreensTest.MenuStandIn()
+        screen = New InsuranceLedgerControl()
+        screen.Show(menu, New CommonInfo(), New Form())
+    End Sub
+
+    ''' <summary>保険者(番号、開始年月、名称、地域区分)を登録する</summary>
+    Friend Shared Sub RegistInsurers(ByVal ParamArray insurers()() As String)
+        Dim controller As New InsuranceLedgerController()
         For Each insurer() As String In insurers
             Dim insurance As New Insurance()
             insurance.SetInsuranceNo(insurer(0))
@@ -38,9 +47,6 @@ Public Class InsuranceLedgerTest
             insurance.SetInsuranceAreaPriceList(controller.GetMaxInsuranceAreaPrice(insurer(3), "999999"))
             controller.RegistInsurance(insurance)
         Next
-        menu = New MenuScreensTest.MenuStandIn()
-        screen = New InsuranceLedgerControl()
-        screen.Show(menu, New CommonInfo(), New Form())
     End Sub
 
     ''' <summary>ツールバーのボタン(0 閉じる、2 新規作成、4 削除、6 印刷)を押し、出たメッセージを返す</summary>
@@ -67,9 +73,13 @@ Public Class InsuranceLedgerTest
         End Using
     End Function
 
-    ''' <summary>保険者一覧を開いて index 行目を選ぶ</summary>
     Private Function Pick(ByVal index As Integer, ByVal ParamArray answers() As DialogResult) As List(Of String)
-        C(Of CustomCmbBoxListView)("icmb_Insurer").Controls.OfType(Of Button)().First().PerformClick()
+        Return PickInsurer(screen, index, answers)
+    End Function
+
+    ''' <summary>保険者一覧を開いて index 行目を選ぶ</summary>
+    Friend Shared Function PickInsurer(ByVal screen As Form, ByVal index As Integer, ByVal ParamArray answers() As DialogResult) As List(Of String)
+        MenuScreensTest.Find(Of CustomCmbBoxListView)(screen, "icmb_Insurer").Controls.OfType(Of Button)().First().PerformClick()
         Application.DoEvents()
         Using answerer As New DialogAnswerer(answers)
             screen.Controls.OfType(Of ListView)().First().Items(index).Selected = True
