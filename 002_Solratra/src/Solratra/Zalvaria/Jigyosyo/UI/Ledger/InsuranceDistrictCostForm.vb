@@ -362,6 +362,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA2.Items Is Nothing And icmb_ServiceKindA2.Items.Count <= 1 Then
+            If icmb_ServiceKindA2.Items.Count = 1 Then
+                icmb_ServiceKindA2.SelectedIndex = 0
+            End If
             icmb_ServiceKindA2.Enabled = False
         End If
 
@@ -374,6 +377,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA3.Items Is Nothing And icmb_ServiceKindA3.Items.Count <= 1 Then
+            If icmb_ServiceKindA3.Items.Count = 1 Then
+                icmb_ServiceKindA3.SelectedIndex = 0
+            End If
             icmb_ServiceKindA3.Enabled = False
         End If
 
@@ -386,6 +392,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA4.Items Is Nothing And icmb_ServiceKindA4.Items.Count <= 1 Then
+            If icmb_ServiceKindA4.Items.Count = 1 Then
+                icmb_ServiceKindA4.SelectedIndex = 0
+            End If
             icmb_ServiceKindA4.Enabled = False
         End If
 
@@ -398,6 +407,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA6.Items Is Nothing And icmb_ServiceKindA6.Items.Count <= 1 Then
+            If icmb_ServiceKindA6.Items.Count = 1 Then
+                icmb_ServiceKindA6.SelectedIndex = 0
+            End If
             icmb_ServiceKindA6.Enabled = False
         End If
 
@@ -410,6 +422,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA7.Items Is Nothing And icmb_ServiceKindA7.Items.Count <= 1 Then
+            If icmb_ServiceKindA7.Items.Count = 1 Then
+                icmb_ServiceKindA7.SelectedIndex = 0
+            End If
             icmb_ServiceKindA7.Enabled = False
         End If
 
@@ -422,6 +437,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA8.Items Is Nothing And icmb_ServiceKindA8.Items.Count <= 1 Then
+            If icmb_ServiceKindA8.Items.Count = 1 Then
+                icmb_ServiceKindA8.SelectedIndex = 0
+            End If
             icmb_ServiceKindA8.Enabled = False
         End If
 
@@ -435,6 +453,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindA9.Items Is Nothing And icmb_ServiceKindA9.Items.Count <= 1 Then
+            If icmb_ServiceKindA9.Items.Count = 1 Then
+                icmb_ServiceKindA9.SelectedIndex = 0
+            End If
             icmb_ServiceKindA9.Enabled = False
         End If
 
@@ -447,6 +468,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindAA.Items Is Nothing And icmb_ServiceKindAA.Items.Count <= 1 Then
+            If icmb_ServiceKindAA.Items.Count = 1 Then
+                icmb_ServiceKindAA.SelectedIndex = 0
+            End If
             icmb_ServiceKindAA.Enabled = False
         End If
 
@@ -459,6 +483,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindAB.Items Is Nothing And icmb_ServiceKindAB.Items.Count <= 1 Then
+            If icmb_ServiceKindAB.Items.Count = 1 Then
+                icmb_ServiceKindAB.SelectedIndex = 0
+            End If
             icmb_ServiceKindAB.Enabled = False
         End If
 
@@ -471,6 +498,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindAC.Items Is Nothing And icmb_ServiceKindAC.Items.Count <= 1 Then
+            If icmb_ServiceKindAC.Items.Count = 1 Then
+                icmb_ServiceKindAC.SelectedIndex = 0
+            End If
             icmb_ServiceKindAC.Enabled = False
         End If
 
@@ -483,6 +513,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindAD.Items Is Nothing And icmb_ServiceKindAD.Items.Count <= 1 Then
+            If icmb_ServiceKindAD.Items.Count = 1 Then
+                icmb_ServiceKindAD.SelectedIndex = 0
+            End If
             icmb_ServiceKindAD.Enabled = False
         End If
 
@@ -495,6 +528,9 @@ Public Class InsuranceDistrictCostForm
 
         '値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindAE.Items Is Nothing And icmb_ServiceKindAE.Items.Count <= 1 Then
+            If icmb_ServiceKindAE.Items.Count = 1 Then
+                icmb_ServiceKindAE.SelectedIndex = 0
+            End If
             icmb_ServiceKindAE.Enabled = False
         End If
 
@@ -509,6 +545,9 @@ Public Class InsuranceDistrictCostForm
 
         '予防ケアマネ値が１つの時はコンボボックスをEnabled＝Falseとする
         If Not icmb_ServiceKindAF.Items Is Nothing And icmb_ServiceKindAF.Items.Count <= 1 Then
+            If icmb_ServiceKindAF.Items.Count = 1 Then
+                icmb_ServiceKindAF.SelectedIndex = 0
+            End If
             icmb_ServiceKindAF.Enabled = False
         End If
     End Sub
