@@ -302,7 +302,7 @@ Namespace Solratra.Zalvaria.Jigyosyo.UI.Ledger
             ' Every price item is stamped with the current number, start month and end month, so
             ' the items follow the header even if those fields were edited after prices were set.
             Dim insuranceAreaPriceitemList As IList = currentInsurance.GetInsuranceAreaPriceList()
-            If insuranceAreaPriceitemList IsNot Nothing And Not insuranceAreaPriceitemList.Count = 0 Then
+            If insuranceAreaPriceitemList IsNot Nothing AndAlso Not insuranceAreaPriceitemList.Count = 0 Then
                 For Each insuranceAreaPriceitem As InsuranceDistrictCost In insuranceAreaPriceitemList
                     insuranceAreaPriceitem.SetInsuranceNo(ied_No.Text)
                     insuranceAreaPriceitem.SetStartMonth(DateUtil.ToDominicalMonth(idt_Nengetsu.Text))
@@ -468,7 +468,7 @@ Namespace Solratra.Zalvaria.Jigyosyo.UI.Ledger
             If tmpInsuranceAreaPriceList IsNot Nothing And tmpInsuranceAreaPriceList.Count > 0 Then
                 insuranceAreaPriceList = tmpInsuranceAreaPriceList
             Else
-                If currentInsurance.GetInsuranceAreaPriceList() IsNot Nothing And currentInsurance.GetInsuranceAreaPriceList().Count > 0 Then
+                If currentInsurance.GetInsuranceAreaPriceList() IsNot Nothing AndAlso currentInsurance.GetInsuranceAreaPriceList().Count > 0 Then
                 Else
                     currentInsurance.SetInsuranceAreaPriceList(maxAreaPriceMasterList)
                 End If
@@ -633,15 +633,16 @@ Namespace Solratra.Zalvaria.Jigyosyo.UI.Ledger
             If Not ied_No.Text.Trim.Equals("") AndAlso ied_No.Text.Length >= 2 Then
                 pageName = pageName & "#" & ied_No.Text.Substring(0, 2)
             End If
-            Dim p = New Process()
-            With p.StartInfo
-                .FileName = "iexplore.exe"
-                .Arguments = pageName
-                .Verb = "open"
-                .WindowStyle = ProcessWindowStyle.Normal
-            End With
+            Using p As New Process()
+                With p.StartInfo
+                    .FileName = "iexplore.exe"
+                    .Arguments = pageName
+                    .Verb = "open"
+                    .WindowStyle = ProcessWindowStyle.Normal
+                End With
 
-            p.Start()
+                p.Start()
+            End Using
 
         End Sub
 
