@@ -96,8 +96,7 @@ Partial Class InsurancePrintForm
         Me.idt_TaisyoNengetu.ContentAlignment = System.Drawing.ContentAlignment.MiddleLeft
         Me.idt_TaisyoNengetu.DisabledBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.idt_TaisyoNengetu.DisabledForeColor = System.Drawing.Color.Black
-        Dim lit2 As GrapeCity.Win.Editors.Fields.DateLiteralDisplayField = New GrapeCity.Win.Editors.Fields.DateLiteralDisplayField
-        lit2.Text = "平成"
+        Dim lit2 As GrapeCity.Win.Editors.Fields.DateEraDisplayField = New GrapeCity.Win.Editors.Fields.DateEraDisplayField
         eraYear2 = New GrapeCity.Win.Editors.Fields.DateEraYearDisplayField
         eraYear2.ShowLeadingZero = True
         Dim lit8 As GrapeCity.Win.Editors.Fields.DateLiteralDisplayField = New GrapeCity.Win.Editors.Fields.DateLiteralDisplayField
@@ -109,8 +108,7 @@ Partial Class InsurancePrintForm
         Me.idt_TaisyoNengetu.DisplayFields.AddRange(New GrapeCity.Win.Editors.Fields.DateDisplayField() {lit2, eraYear2, lit8, month2, lit15})
         Me.idt_TaisyoNengetu.DropDown.AllowDrop = False
         Me.idt_TaisyoNengetu.DropDownCalendar.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Dim lit16 As GrapeCity.Win.Editors.Fields.DateLiteralField = New GrapeCity.Win.Editors.Fields.DateLiteralField
-        lit16.Text = "平成"
+        Dim lit16 As GrapeCity.Win.Editors.Fields.DateEraField = New GrapeCity.Win.Editors.Fields.DateEraField
         eraYear3 = New GrapeCity.Win.Editors.Fields.DateEraYearField
         Dim lit18 As GrapeCity.Win.Editors.Fields.DateLiteralField = New GrapeCity.Win.Editors.Fields.DateLiteralField
         lit18.Text = "年"
