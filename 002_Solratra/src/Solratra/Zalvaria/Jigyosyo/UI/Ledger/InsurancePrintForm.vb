@@ -49,7 +49,7 @@ Public Class InsurancePrintForm
 
             '対象年月
             Dim selectedMonth As String = DateUtil.ToDominicalMonth(Me.idt_TaisyoNengetu.Text)
-            GetTargetInsurance(selectedMonth)
+            currentInsurance = GetTargetInsurance(selectedMonth)
 
             PreviewInsurance()
 
