@@ -397,7 +397,8 @@ Partial Public Class InsuranceLedgerControl
             If strBrowse.Contains("既定ブラウザ") Then
 
                 '既定のブラウザで開く 
-                System.Diagnostics.Process.Start(strHtmlDirectory)
+                Using System.Diagnostics.Process.Start(strHtmlDirectory)
+                End Using
 
             Else
 
@@ -426,6 +427,8 @@ Partial Public Class InsuranceLedgerControl
                 MessageBoxViewer.ShowDialog("EK0004", arguments)
             End If
 
+        Finally
+            p.Dispose()
         End Try
 
     End Sub
