@@ -402,7 +402,7 @@ Partial Public Class InsuranceLedgerControl
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Only this one message and parameter pair closes the insurer list view. Every message,
         ' including this one, still reaches the base WndProc below.
-        If m.WParam.ToInt32() = 2 AndAlso m.Msg = 161 Then 'dropdown listは消えるが、変更直後の値が入っているため対象外とする
+        If m.Msg = 161 AndAlso m.WParam.ToInt64() = 2 Then 'dropdown listは消えるが、変更直後の値が入っているため対象外とする
             Me.icmb_Insurer.SetListViewDisplay()
         End If
 
