@@ -15,7 +15,7 @@ Public Class ConvertConfirmForm
     ''' </summary>
     Public Overloads Function ShowDialog(ByVal owner As IWin32Window, ByVal password As String) As DialogResult
         Me.password = password
-        Return MyBase.ShowDialog()
+        Return MyBase.ShowDialog(owner)
     End Function
 
     Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
