@@ -216,7 +216,12 @@ Public Class MasterMenuForm
                         Me.btn_ToEnable.BackgroundImage = My.Resources.Resources.enabled
                         Me.btn_ToDisable.Enabled = False
                         Me.btn_ToDisable.BackgroundImage = My.Resources.Resources.disEnabled
-                        btn_TokuteiMaster.Enabled = False
+                        Dim medicalCareController As Controller.Master.MedicalCareMasterController = New Controller.Master.MedicalCareMasterController()
+                        If medicalCareController.IsImported() Then
+                            btn_TokuteiMaster.Enabled = False
+                        Else
+                            btn_TokuteiMaster.Enabled = True
+                        End If
                         Me.Cursor = Cursors.Default
 
                         Exit Do
