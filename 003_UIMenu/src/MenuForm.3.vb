@@ -20,24 +20,29 @@ Partial Public Class MenuForm
             checkTimeLimit(btn_SoshinJyunbi)
 
             Me.Cursor = Cursors.WaitCursor
+            Dim sender1 As UI.Sender.SenderPrepareControl = Nothing
             Try
-                Dim sender1 As New UI.Sender.SenderPrepareControl()
+                sender1 = New UI.Sender.SenderPrepareControl()
                 sender1.Show(Me, commInfo, Me)
             Catch ex As Business.BusinessException
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowWarningDialog(ex)
                 Me.Cursor = Cursors.Default
-                ' The last control in the form's collection is taken off, and currentFormID is
+                ' The preparation control is taken off if it was added, and currentFormID is
                 ' reset, so the menu counts no screen as open.
-                Me.Controls.RemoveAt(Me.Controls.Count - 1)
+                If sender1 IsNot Nothing AndAlso Me.Controls.Contains(sender1) Then Me.Controls.Remove(sender1)
                 currentFormID = FormID.None
+                SetUsableButton()
+                SetNewUsableButton()
                 Exit Sub
             Catch ex As Exception
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowErrorDialog(ex)
                 Me.Cursor = Cursors.Default
-                Me.Controls.RemoveAt(Me.Controls.Count - 1)
+                If sender1 IsNot Nothing AndAlso Me.Controls.Contains(sender1) Then Me.Controls.Remove(sender1)
                 currentFormID = FormID.None
+                SetUsableButton()
+                SetNewUsableButton()
                 Exit Sub
             End Try
             Me.Cursor = Cursors.Default
@@ -147,6 +152,7 @@ Partial Public Class MenuForm
     Private Sub mnu_Version_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_Version.Click
         Dim frm As VersionForm = New VersionForm
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 #End Region
 
@@ -169,6 +175,7 @@ Partial Public Class MenuForm
         Dim frm As SelectJigyosyoForm = New SelectJigyosyoForm
         Dim dgRes As DialogResult
         dgRes = frm.ShowDialog(Me)
+        frm.Dispose()
 
         If dgRes = Windows.Forms.DialogResult.OK Then
             UpdateTitle()
@@ -237,6 +244,7 @@ Partial Public Class MenuForm
         Me.Cursor = Cursors.WaitCursor
         Dim frm As SupportForm = New SupportForm
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 #End Region
 
@@ -279,6 +287,7 @@ Partial Public Class MenuForm
         Dim frm As MDBUpdateForm = New MDBUpdateForm
 
         frm.ShowDialog(Me, False) 'コンバートをしたくない場合にはこちらを実施してください
+        frm.Dispose()
 
     End Sub
     Private Sub Convert()
