@@ -64,10 +64,11 @@ Public Class NoticeForm
 
             ' The file is read with the system's default ANSI code page, so the notice file must
             ' be saved in that encoding. A missing file throws and is handled below.
-            Dim sr As New System.IO.StreamReader(strFile, System.Text.Encoding.Default)
+            Using sr As New System.IO.StreamReader(strFile, System.Text.Encoding.Default)
 
-            '該当する開示文ファイルを読み込まれ、"お知らせテキスト"に表示する
-            ied_Notice.Text = sr.ReadToEnd()
+                '該当する開示文ファイルを読み込まれ、"お知らせテキスト"に表示する
+                ied_Notice.Text = sr.ReadToEnd()
+            End Using
             ied_Notice.ScrollBars = ScrollBars.Vertical
 
         Catch ex As Exception
