@@ -20,8 +20,11 @@ Public Class TuningForm
         g.DrawRectangle(p, 0, 0, 220, 70)
         g.FillRectangle(b, 5, 5, 210, 60)
         Dim myFont As New Font("ＭＳ ゴシック", 11, FontStyle.Regular, GraphicsUnit.Point, CType(128, Byte))
-        g.DrawString("最適化中です。", myFont, New SolidBrush(Color.Black), 10, 15)
-        g.DrawString("しばらくお待ちください。", myFont, New SolidBrush(Color.Black), 10, 35)
+        g.DrawString("最適化中です。", myFont, Brushes.Black, 10, 15)
+        g.DrawString("しばらくお待ちください。", myFont, Brushes.Black, 10, 35)
+        myFont.Dispose()
+        b.Dispose()
+        p.Dispose()
     End Sub
 
 End Class
