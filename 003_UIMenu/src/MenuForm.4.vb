@@ -243,6 +243,7 @@ Private Sub mnu_Manual_Click(sender As Object, e As EventArgs) Handles btn_NewMa
     dialog = New ManualForm
 
     dialog.ShowDialog(Me)
+    dialog.Dispose()
 
     Me.Cursor = Cursors.Default
 
@@ -461,8 +462,9 @@ Private Sub SetOshirase()
         strCompFile = KaigoPath & "\Guide\Notice\" & "Notice" & OshiraseID & ".txt"
 
         ' In .NET Framework, Encoding.Default is the system ANSI code page.
-        Dim sr As New StreamReader(strCompFile, System.Text.Encoding.Default)
-        txt_Oshirase.Text = sr.ReadToEnd()
+        Using sr As New StreamReader(strCompFile, System.Text.Encoding.Default)
+            txt_Oshirase.Text = sr.ReadToEnd()
+        End Using
 
         txt_Oshirase.ScrollBars = ScrollBars.Vertical
 
