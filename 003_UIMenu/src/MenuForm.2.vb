@@ -665,10 +665,12 @@ Partial Public Class MenuForm
             ' BenefitMenuForm is modal. Cancel restores focus and leaves every button as it was.
             ' Unlike the other screens, the menu form itself is not hidden here.
             If b.ShowDialog(Me) = System.Windows.Forms.DialogResult.Cancel Then
+                b.Dispose()
                 Me.ActiveControl = btn_KyufuKanri
                 Exit Sub
 
             Else
+                b.Dispose()
                 btn_KyufuKanri.BackColor = SelectedBtnBackColor
             End If
 
