@@ -39,17 +39,20 @@ Public Class MenuTest
         timer.Start()
     End Sub
 
-    ''' <summary>新しいデータベースでの起動。ログイン事業所なし。
-    ''' お知らせは起動フォルダ(テストホスト)の ..\Guide\Notice\Notice.txt</summary>
+    ''' <summary>お知らせは起動フォルダ(テストホスト)の ..\Guide\Notice\Notice.txt</summary>
+    Private Shared Function NoticeFile() As String
+        Return Path.Combine(Path.GetDirectoryName(Application.StartupPath), "TestHost", "Guide", "Notice", "Notice.txt")
+    End Function
+
+    ''' <summary>新しいデータベースでの起動。ログイン事業所なし</summary>
     Private Shared Function NewStart(Optional ByVal noticeFlag As String = "") As String
         Dim folder As String = TestDatabase.CreateNew()
         File.WriteAllText(Path.Combine(Application.StartupPath, "kaigo_l_v.ini"), "[Setting]" & vbLf & "NoticeFlag=" & noticeFlag & vbLf)
-        Dim noticeFile As String = Path.Combine(Path.GetDirectoryName(Application.StartupPath), "TestHost", "Guide", "Notice", "Notice.txt")
-        Directory.CreateDirectory(Path.GetDirectoryName(noticeFile))
-        ' The menu reads the notice with a StreamReader it leaves to the finalizer, which holds the file.
+        Directory.CreateDirectory(Path.GetDirectoryName(NoticeFile()))
+        ' Forms that earlier tests left to the finalizer are finalized now, not while this start runs its dialogs.
         GC.Collect()
         GC.WaitForPendingFinalizers()
-        File.WriteAllText(noticeFile, NOTICE)
+        File.WriteAllText(NoticeFile(), NOTICE)
         OfficeLedger.GetInstance().SetLoginOffice("")
         For Each form As MenuForm In Application.OpenForms.OfType(Of MenuForm)().ToList()
             form.Dispose()
@@ -146,6 +149,8 @@ Public Class MenuTest
         Assert.False(setForm.Visible)
         Assert.True(Menu().Visible)
         Assert.Equal(NOTICE, shownNotice)
+        ' 読み終えたお知らせのファイルは閉じてあり、次のお知らせに置き換えられる
+        File.WriteAllText(NoticeFile(), NOTICE)
         Dim flags As String = File.ReadAllText(Path.Combine(Application.StartupPath, "kaigo_l_v.ini"))
         Assert.Contains("NoticeFlag=1", flags)
         Assert.Contains("NoticeCheckDate=" & Util.DateUtil.ToDominicalMonth(DateTime.Now), flags)
