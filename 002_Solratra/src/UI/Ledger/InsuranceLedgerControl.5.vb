@@ -76,19 +76,19 @@ Partial Public Class InsuranceLedgerControl
 
             'コード,上限額地域番号は変更後のものを取得 
             Dim insuranceNo As String = Me.ied_No.Text
-            Dim nengetsuEra As String = String.Empty
+            Dim chiikiKubun As String = String.Empty
             '上限額地域番号の場合、エラー時の検索の為に無き番号に当てる 
-            Dim areaPriceNo As String = "999999"
+            Dim startYM As String = "999999"
 
-            ' nengetsuEra stays empty unless both a category and a month are chosen; it is then
+            ' chiikiKubun stays empty unless both a category and a month are chosen; it is then
             ' read from SubItems at the selected category index.
             If Not (Me.icmb_ChiikiKubun.SelectedIndex <= 0) AndAlso Not (Me.icmb_NengetsuEra.DominicalDate.Equals(Nothing)) Then
-                nengetsuEra = CStr(Me.icmb_ChiikiKubun.SubItems.Item(Me.icmb_ChiikiKubun.SelectedIndex))
+                chiikiKubun = CStr(Me.icmb_ChiikiKubun.SubItems.Item(Me.icmb_ChiikiKubun.SelectedIndex))
             End If
 
             ' The result is kept in maxAreaPriceMasterList and reused as the fallback price list
             ' further down.
-            maxAreaPriceMasterList = param.GetMaxInsuranceAreaPrice(nengetsuEra, areaPriceNo)
+            maxAreaPriceMasterList = param.GetMaxInsuranceAreaPrice(chiikiKubun, startYM)
 
             If isDataExists Then
                 '本来存在しない料金 
@@ -329,7 +329,7 @@ Partial Public Class InsuranceLedgerControl
 
             ' This runs before the price values below are written, so the insurer or master prices
             ' are always set last.
-            Call SetIcmbAreaPriceValue(nengetsuEra, areaPriceNo)
+            Call SetIcmbAreaPriceValue(chiikiKubun, startYM)
 
             If Not (insuranceAreaPriceList Is Nothing) AndAlso insuranceAreaPriceList.Count <> 0 Then
                 '保険者料金がある場合 
