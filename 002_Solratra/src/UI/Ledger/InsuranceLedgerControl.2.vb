@@ -63,18 +63,18 @@ Partial Public Class InsuranceLedgerControl
         Me.observable.AddObserver(observer)
 
         '共通情報を保持
-        Me.strCommInfo = commInfo
+        Me.commInfo = commInfo
         ' Reference mode needs both a non-null commInfo and IsReference. Otherwise the code and
         ' month are empty and no lookup runs.
         If Not IsNothing(commInfo) AndAlso commInfo.IsReference Then
 
             'パラメータ取得
-            Me.strIsRef = commInfo.IsReference
+            Me.isReference = commInfo.IsReference
             Me.strIsuranceCode = commInfo.InsuranceCode
             Me.strStartDate = commInfo.KaisiNengetsu
         Else
             '初期値セット
-            Me.strIsRef = False
+            Me.isReference = False
             Me.strIsuranceCode = String.Empty
             Me.strStartDate = String.Empty
         End If
@@ -90,10 +90,10 @@ Partial Public Class InsuranceLedgerControl
             Me.grp_LimitMoney.Enabled = False
 
             'ファンクションキーを設定する
-            Me.strCommInfo.GamenName = FormName.FormName_HKN
+            Me.commInfo.GamenName = FormName.FormName_HKN
 
             'フォームタイトルを設定する
-            Me.Text = UI.Hlp.SetFormTitle.SetTitle(Me.strCommInfo)
+            Me.Text = UI.Hlp.SetFormTitle.SetTitle(Me.commInfo)
             UI.Hlp.SetFormHelp.SetFormHelp(Me, Me.ToolStripMenuItem)
 
             Me.ToolTip1.SetToolTip(btn_ChiikiList, "都道府県別　地域区分適用地域一覧表を参照")
@@ -121,7 +121,7 @@ Partial Public Class InsuranceLedgerControl
             Dim formlocX As Integer
             Dim formlocY As Integer
             ' The lookup and the reference-mode layout apply only when opened for reference.
-            If Me.strIsRef Then
+            If Me.isReference Then
 
                 Dim ledgerController As Controller.Ledger.InsuranceLedgerController = New Controller.Ledger.InsuranceLedgerController()
 
@@ -304,7 +304,7 @@ Partial Public Class InsuranceLedgerControl
         Dim index As Integer = Me.spr_ServiceList.CurrentRow.Index
 
         ' Only a result other than Cancel refreshes the service list.
-        If serviceInfoForm.ShowDialog(Me, selectedService, payLimitBase, pastFlg, strIsRef) <> DialogResult.Cancel Then
+        If serviceInfoForm.ShowDialog(Me, selectedService, payLimitBase, pastFlg, isReference) <> DialogResult.Cancel Then
 
             '再表示
             SetInsuranceServiceData(currentInsurance.GetInsuranceServices())

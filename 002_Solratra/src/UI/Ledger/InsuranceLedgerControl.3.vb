@@ -36,7 +36,7 @@ Partial Public Class InsuranceLedgerControl
             grp_ServiceInfo.Visible = True
             spr_ServiceList.Visible = True
             '「参照」モードの既存保険はデフォルトで出力可とする。（#45320による）
-            If strIsRef OrElse Not isNew Then
+            If isReference OrElse Not isNew Then
                 tlb_btn_Print.Enabled = True
             Else
                 tlb_btn_Print.Enabled = False
@@ -195,7 +195,7 @@ Partial Public Class InsuranceLedgerControl
                 ' The amount group is enabled only for a non-blank district outside reference
                 ' mode. With the blank item selected its enabled state is left as it was.
                 If Me.icmb_ChiikiKubun.SelectedIndex <> 0 Then
-                    If Not strIsRef Then
+                    If Not isReference Then
                         Me.grp_Zengaku.Enabled = True
                     Else
                         Me.grp_Zengaku.Enabled = False
@@ -517,7 +517,7 @@ Partial Public Class InsuranceLedgerControl
         rdo_Hokensya.Checked = True
 
         SetAllControlBackColor(Color.White)
-        If strIsRef Then
+        If isReference Then
             '「参照」モードの場合は出力不可とする（#45320による）
             tlb_btn_Print.Enabled = False
         Else

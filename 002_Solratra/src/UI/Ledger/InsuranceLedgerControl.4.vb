@@ -417,7 +417,7 @@ Partial Public Class InsuranceLedgerControl
     Private Sub DoReturn()
         ' In reference mode the screen closes without confirmation and without notifying the menu.
         ' Otherwise, unsaved edits ask QKC004 and close only on Yes.
-        If strIsRef = True Then
+        If isReference = True Then
             'Dispose処理
             Me.Dispose()
         Else

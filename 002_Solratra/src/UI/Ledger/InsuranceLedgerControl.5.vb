@@ -103,7 +103,7 @@ Partial Public Class InsuranceLedgerControl
 
                         If Not (Me.icmb_NengetsuEra.DominicalDate.Equals(Nothing)) Then
                             '地域区分が選ばれていて年月が選ばれている場合 
-                            If strIsRef = False Then
+                            If isReference = False Then
                                 '新規・編集中 
                                 Me.grp_Zengaku.Enabled = True
                             Else
@@ -159,7 +159,7 @@ Partial Public Class InsuranceLedgerControl
 
                         If Not (Me.icmb_NengetsuEra.DominicalDate.Equals(Nothing)) Then
                             '地域区分が選ばれていて年月が選ばれている場合 
-                            If strIsRef = False Then
+                            If isReference = False Then
                                 '新規・編集中 
                                 Me.grp_Zengaku.Enabled = True
                             Else
@@ -207,7 +207,7 @@ Partial Public Class InsuranceLedgerControl
 
                         If Not (Me.icmb_NengetsuEra.DominicalDate.Equals(Nothing)) Then
                             '地域区分が選ばれていて年月が選ばれている場合 
-                            If strIsRef = False Then
+                            If isReference = False Then
                                 '新規・編集中 
                                 Me.grp_Zengaku.Enabled = True
                             Else
@@ -250,7 +250,7 @@ Partial Public Class InsuranceLedgerControl
 
                         If Not (Me.icmb_NengetsuEra.DominicalDate.Equals(Nothing)) Then
                             '地域区分が選ばれていて年月が選ばれている場合 
-                            If strIsRef = False Then
+                            If isReference = False Then
                                 '新規・編集中 
                                 Me.grp_Zengaku.Enabled = True
                             Else
@@ -354,7 +354,7 @@ Partial Public Class InsuranceLedgerControl
 
             If Not (Me.icmb_ChiikiKubun.SelectedIndex = 0) Then
                 '地域区分が選ばれていて年月が選ばれている場合 
-                If strIsRef = False Then
+                If isReference = False Then
                     '新規・編集中 
                     Me.grp_Zengaku.Enabled = True
                 Else
@@ -508,7 +508,7 @@ Partial Public Class InsuranceLedgerControl
 
             If Not String.IsNullOrEmpty(currentInsurance.GetDistrictTypeCode()) Then
                 '地域区分が選ばれている場合 
-                If strIsRef = False Then
+                If isReference = False Then
                     '新規・編集中 
                     Me.grp_Zengaku.Enabled = True
                 Else
@@ -556,7 +556,7 @@ Partial Public Class InsuranceLedgerControl
 
             If Not String.IsNullOrEmpty(currentInsurance.GetDistrictTypeCode()) Then
                 '地域区分が選ばれている場合 
-                If strIsRef = False Then
+                If isReference = False Then
                     '新規・編集中 
                     Me.grp_Zengaku.Enabled = True
                 Else
@@ -603,7 +603,7 @@ Partial Public Class InsuranceLedgerControl
         If icmb_Insurer.SelectedIndex >= 0 Then
             Me.SuspendLayout()
             '何か選択されている場合 
-            If strIsRef Then
+            If isReference Then
                 '参照モードの場合 
                 '色を白にする(エラーの可能性があるため) 
                 SetAllControlBackColor(Color.White)
@@ -644,7 +644,7 @@ Partial Public Class InsuranceLedgerControl
 
             If Me.icmb_ChiikiKubun.SelectedIndex > 0 Then
                 '地域区分が選ばれている場合 
-                If strIsRef = False Then
+                If isReference = False Then
                     '新規・編集中 
                     Me.grp_Zengaku.Enabled = True
                 Else
@@ -680,7 +680,7 @@ Partial Public Class InsuranceLedgerControl
             Me.grp_ServiceInfo.Visible = True
             Me.spr_ServiceList.Visible = True
             ' Printing is blocked only while a new record is being entered outside reference mode.
-            If Me.strIsRef OrElse Not Me.isNew Then
+            If Me.isReference OrElse Not Me.isNew Then
                 Me.tlb_btn_Print.Enabled = True
             Else
                 Me.tlb_btn_Print.Enabled = False

@@ -190,7 +190,7 @@ Partial Public Class InsuranceLedgerControl
             Me.grp_ServiceInfo.Visible = True
             Me.spr_ServiceList.Visible = True
 
-            If Me.strIsRef OrElse Not Me.isNew Then
+            If Me.isReference OrElse Not Me.isNew Then
                 Me.tlb_btn_Print.Enabled = True
             Else
                 Me.tlb_btn_Print.Enabled = False
@@ -246,7 +246,7 @@ Partial Public Class InsuranceLedgerControl
     Private Sub btn_Cancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
 
         ' Reference mode never holds edits, so it resets without asking.
-        If strIsRef Then
+        If isReference Then
             'ADD 2008/06/09
             SetDefaultMode()
             Me.icmb_Insurer.SelectedIndex = -1
@@ -344,7 +344,7 @@ Partial Public Class InsuranceLedgerControl
     '*****************************************
     Private Sub InsuranceLedgerControl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         '参照画面表示中の場合は、自画面を閉じて参照画面をアクティブにする
-        If strIsRef Then
+        If isReference Then
             'ADD 2008/06/09
             Dispose()
             If Not IsNothing(perForm) Then

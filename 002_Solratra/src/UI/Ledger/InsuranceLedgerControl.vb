@@ -201,8 +201,8 @@ Namespace UI.Ledger
         Private listViewData As DataTable
         Private strIsuranceCode As String = String.Empty
         Private strStartDate As String = String.Empty
-        Private strIsRef As Boolean
-        Private strCommInfo As CommonInfo
+        Private isReference As Boolean
+        Private commInfo As CommonInfo
 
         Private spr_ServiceListVsBar As VScrollBar
 

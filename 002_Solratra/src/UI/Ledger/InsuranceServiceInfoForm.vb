@@ -14,9 +14,9 @@ Public Class InsuranceServiceInfoForm
     ''' </summary>
     Private insuranceLimitBase As Business.Ledger.MInsurance.TO.InsuranceDivisionPayLimitBase
     ''' <summary>
-    ''' Despite the prefix this is a Boolean, and True means reference mode.
+    ''' True means reference mode.
     ''' </summary>
-    Private strIsRef As Boolean = False
+    Private isReference As Boolean = False
     '***********************************************************************
     '機能      : コンストラクタ
     '作成日付  : 2010/01/31
@@ -42,9 +42,9 @@ Public Class InsuranceServiceInfoForm
                                          ByVal pastFlg As Boolean, _
                                          ByVal isRef As Boolean) _
                                         As System.Windows.Forms.DialogResult
-        ' strIsRef must be set before SetMode and before MyBase.ShowDialog, because both SetMode
+        ' isReference must be set before SetMode and before MyBase.ShowDialog, because both SetMode
         ' and the Load handler read it.
-        strIsRef = isRef
+        isReference = isRef
         ' The dialog keeps this object and writes into it only when 確定 succeeds. Cancel leaves it
         ' untouched.
         Me.insuranceService = insuranceService
@@ -69,7 +69,7 @@ Public Class InsuranceServiceInfoForm
     ' 備考     : 照会モードの場合、「キャンセル」ボタンの押下のみが可能になります
     '----------------------------------------------------------------------------------------------
     Private Sub InsuranceServiceInfoForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        If strIsRef = True Then
+        If isReference = True Then
             ' 確定 is hidden in reference mode, so no values can be written back.
             btn_Touroku.Visible = False
             ' Me.Controls holds only top-level controls. The level fields are reached by disabling
@@ -153,7 +153,7 @@ Public Class InsuranceServiceInfoForm
     '----------------------------------------------------------------------------------------------
     Private Sub SetMode(ByVal targetServiceKind As Business.Master.TO.ServiceKind)
         'コントロールの表示・非表示
-        If strIsRef Then
+        If isReference Then
             'コントロールの表示・非表示
             inm_Shien1.Enabled = False
             ' These may be enabled again by the Select Case below. In reference mode the Load
