@@ -46,7 +46,7 @@ Public Class LoginForm
                 Dim strNoticeFlag As StringBuilder              '告知フラグ(0:書込み規制 1:書込み可能)
                 Dim strNoticeFlags As String                    '告知フラグ(0:書込み規制 1:書込み可能)
                 Dim strNoticeCheckDates As String               'チェック対象月
-                Dim strDirustDate As String                     '告知期間を過ぎたときの設定値
+                Dim strCurrentMonth As String                   '現在の年月
                 Dim intRet As Integer
 
                 strFilePatha = GetApplicationDirectory() & "kaigo_l_v.ini"
@@ -70,11 +70,11 @@ Public Class LoginForm
                     ' to 255 characters.
                     intRet = GetPrivateProfileString("Setting", "NoticeCheckDate", "", strNoticeFlag, strNoticeFlag.Capacity, strFilePatha)
                     strNoticeCheckDates = strNoticeFlag.ToString
-                    strDirustDate = Util.DateUtil.ToDominicalMonth(DateTime.Now)
+                    strCurrentMonth = Util.DateUtil.ToDominicalMonth(DateTime.Now)
 
                     ' The notice shows here only when the flag is exactly "1" and the stored month
                     ' differs from the current one; a missing key reads as "" and shows nothing.
-                    If strNoticeCheckDates.Equals(strDirustDate) = False And strNoticeFlags.Equals("1") Then
+                    If strNoticeCheckDates.Equals(strCurrentMonth) = False And strNoticeFlags.Equals("1") Then
                         ' The flag is written as "0" before the dialog opens, so every later login
                         ' takes the first branch and shows the notice again.
                         WritePrivateProfileString("Setting", "NoticeFlag", "0", strFilePatha)

@@ -169,10 +169,10 @@ Partial Public Class MenuForm
         If Me.mnu_DownLoad.Checked Then
             'ネットチェック
             Dim notice As New NotificationManager
-            Dim errFlg As Boolean = notice.Notification(False)
+            Dim isOnline As Boolean = notice.Notification(False)
             ' The warning is styled and shown only when Notification returned False and the label
             ' is not already visible. In every other case the label is hidden.
-            If errFlg = False AndAlso Me.lbl_NetStatus.Visible = False Then
+            If isOnline = False AndAlso Me.lbl_NetStatus.Visible = False Then
                 Dim netMessage As UIMessage = UIMessageResource.GetInstance().GetUIMessage2("WK0003")
                 Me.lbl_NetStatus.Text = netMessage.GetMessage()
                 Me.lbl_NetStatus.ForeColor = Color.Red                                   'WK0003を赤文字

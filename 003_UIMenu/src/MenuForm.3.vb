@@ -20,17 +20,17 @@ Partial Public Class MenuForm
             checkTimeLimit(btn_SoshinJyunbi)
 
             Me.Cursor = Cursors.WaitCursor
-            Dim sender1 As UI.Sender.SenderPrepareControl = Nothing
+            Dim prepareControl As UI.Sender.SenderPrepareControl = Nothing
             Try
-                sender1 = New UI.Sender.SenderPrepareControl()
-                sender1.Show(Me, commInfo, Me)
+                prepareControl = New UI.Sender.SenderPrepareControl()
+                prepareControl.Show(Me, commInfo, Me)
             Catch ex As Business.BusinessException
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowWarningDialog(ex)
                 Me.Cursor = Cursors.Default
                 ' The preparation control is taken off if it was added, and currentFormID is
                 ' reset, so the menu counts no screen as open.
-                If sender1 IsNot Nothing AndAlso Me.Controls.Contains(sender1) Then Me.Controls.Remove(sender1)
+                If prepareControl IsNot Nothing AndAlso Me.Controls.Contains(prepareControl) Then Me.Controls.Remove(prepareControl)
                 currentFormID = FormID.None
                 SetUsableButton()
                 SetNewUsableButton()
@@ -39,7 +39,7 @@ Partial Public Class MenuForm
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowErrorDialog(ex)
                 Me.Cursor = Cursors.Default
-                If sender1 IsNot Nothing AndAlso Me.Controls.Contains(sender1) Then Me.Controls.Remove(sender1)
+                If prepareControl IsNot Nothing AndAlso Me.Controls.Contains(prepareControl) Then Me.Controls.Remove(prepareControl)
                 currentFormID = FormID.None
                 SetUsableButton()
                 SetNewUsableButton()

@@ -68,12 +68,12 @@ Public Class SetPassWordForm
                 iniText.Clear()
                 Call GetPrivateProfileString("Setting", "NoticeCheckDate", "", _
                     iniText, iniText.Capacity, conFile)
-                Dim nowDate As String = iniText.ToString
-                Dim dateFormat As String = Util.DateUtil.ToDominicalMonth(DateTime.Now)
+                Dim checkDate As String = iniText.ToString
+                Dim currentMonth As String = Util.DateUtil.ToDominicalMonth(DateTime.Now)
                 ' Shows the notice only when NoticeFlag is "1" and the stored month differs from
                 ' the current one. Writing "0" means later starts take the branch above until the
                 ' flag is changed back.
-                If Not (nowDate.Equals(dateFormat)) And result.Equals("1") Then
+                If Not (checkDate.Equals(currentMonth)) And result.Equals("1") Then
                     Call WritePrivateProfileString("Setting", "NoticeFlag", "0", _
                          conFile)
                     NoticeForm.ShowDialog(menuForm)

@@ -295,19 +295,19 @@ Public Class SupportForm
     Private Function GetMasterCondition() As String
         Dim display As String
 
-        Dim stub As ServiceMasterController = New ServiceMasterController()
+        Dim masterController As ServiceMasterController = New ServiceMasterController()
 
         ' The trial master is checked first. If both trial and standard masters are imported, only
         ' the trial message is shown.
-        Dim installedTry As Boolean = stub.IsImportedForTry2
-        Dim installedReal As Boolean = stub.IsImported(True)
+        Dim installedTry As Boolean = masterController.IsImportedForTry2
+        Dim installedReal As Boolean = masterController.IsImported(True)
 
         If installedTry Then
             display = "試用版単位数マスタを取込み"
         ElseIf installedReal Then
             ' The imported month is wrapped in full-width parentheses and followed by 版, then
             ' appended to the standard-master text.
-            Dim importedDate As String = "（" + Util.DateUtil.ToImportJapaneseMonthSupport(stub.GetImportedDateOfCareService) + "版）"
+            Dim importedDate As String = "（" + Util.DateUtil.ToImportJapaneseMonthSupport(masterController.GetImportedDateOfCareService) + "版）"
             display = "介護給付費単位数表標準マスタを取込み" + importedDate
         Else
             ' Shown when neither master is imported.
