@@ -47,7 +47,7 @@ Private Sub mnu_MasterHP_Click(sender As Object, e As EventArgs) Handles mnu_Mas
                                        "", _
                                        ws, _
                                        ws.Capacity, _
-                                       CType(FileName.Clone, String)) Then
+                                       FileName) Then
 
             MasterHPURLPath = ws.ToString
 
@@ -389,7 +389,7 @@ End Sub
 Private Sub SetNewLoginOffice()
     ' The office list is rebuilt only when currentFormID is 0 or Ledger; otherwise the
     ' existing list and its selection stay as they are.
-    If Me.currentFormID = 0 OrElse Me.currentFormID = FormID.Ledger Then
+    If Me.currentFormID = FormID.None OrElse Me.currentFormID = FormID.Ledger Then
         '初期化する
         icmb_Login.Clear()
 

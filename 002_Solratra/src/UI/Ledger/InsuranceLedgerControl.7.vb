@@ -44,17 +44,17 @@ Partial Public Class InsuranceLedgerControl
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A2")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA2.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA2.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA2.SubItems(Me.icmb_ServiceKindA2.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A3")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA3.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA3.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA3.SubItems(Me.icmb_ServiceKindA3.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A4")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA4.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA4.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA4.SubItems(Me.icmb_ServiceKindA4.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
@@ -64,52 +64,52 @@ Partial Public Class InsuranceLedgerControl
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A6")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA6.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA6.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA6.SubItems(Me.icmb_ServiceKindA6.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A7")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA7.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA7.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA7.SubItems(Me.icmb_ServiceKindA7.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A8")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA8.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA8.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA8.SubItems(Me.icmb_ServiceKindA8.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("A9")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindA9.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindA9.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindA9.SubItems(Me.icmb_ServiceKindA9.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("AA")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindAA.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindAA.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindAA.SubItems(Me.icmb_ServiceKindAA.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("AB")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindAB.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindAB.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindAB.SubItems(Me.icmb_ServiceKindAB.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("AC")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindAC.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindAC.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindAC.SubItems(Me.icmb_ServiceKindAC.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("AD")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindAD.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindAD.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindAD.SubItems(Me.icmb_ServiceKindAD.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("AE")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindAE.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindAE.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindAE.SubItems(Me.icmb_ServiceKindAE.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         insuranceAreaPrice = New Business.Master.TO.InsuranceDistrictCost
         insuranceAreaPrice.SetServiceKindCode("AF")
-        insuranceAreaPrice.SetPayrollTypeCode(CStr(DirectCast(Me.icmb_ServiceKindAF.SubItems, Dictionary(Of Integer, Object))(Me.icmb_ServiceKindAF.SelectedIndex)))
+        insuranceAreaPrice.SetPayrollTypeCode(CStr(Me.icmb_ServiceKindAF.SubItems(Me.icmb_ServiceKindAF.SelectedIndex)))
         calCulData.Add(insuranceAreaPrice)
 
         ' When true, the current list and the temporary list point to the same new ArrayList, not
@@ -301,7 +301,7 @@ Partial Public Class InsuranceLedgerControl
             spr_ServiceList.Rows(e.RowIndex).Cells(0).Selected = True
 
             ' Cell 0 of the clicked row is selected first, so the edit handler works on this row.
-            btn_Shusei_Click(sender, DirectCast(e, System.EventArgs))
+            btn_Shusei_Click(sender, e)
         End If
 
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class InsuranceLedgerControl
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' Only this one message and parameter pair closes the insurer list view. Every message,
         ' including this one, still reaches the base WndProc below.
-        If m.Msg = 161 AndAlso m.WParam.ToInt64() = 2 Then 'dropdown listは消えるが、変更直後の値が入っているため対象外とする
+        If m.Msg = 161 AndAlso m.WParam.ToInt64() = HTCAPTION Then 'dropdown listは消えるが、変更直後の値が入っているため対象外とする
             Me.icmb_Insurer.SetListViewDisplay()
         End If
 
