@@ -865,9 +865,6 @@ Partial Public Class MenuForm
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' KWKDL-190 e-kensakuパス対応
-    ''' </history>
     Private Sub mnu_QandA_Click(sender As Object, e As EventArgs) Handles mnu_QandA.Click
 
         Dim dao As New KDS_DL_QA.QADao

@@ -35,7 +35,7 @@ Partial Public Class InsuranceLedgerControl
             grp_Zengaku.Visible = True
             grp_ServiceInfo.Visible = True
             spr_ServiceList.Visible = True
-            '「参照」モードの既存保険はデフォルトで出力可とする。（#45320による）
+            '「参照」モードの既存保険はデフォルトで出力可とする。
             If isReference OrElse Not isNew Then
                 tlb_btn_Print.Enabled = True
             Else
@@ -518,7 +518,7 @@ Partial Public Class InsuranceLedgerControl
 
         SetAllControlBackColor(Color.White)
         If isReference Then
-            '「参照」モードの場合は出力不可とする（#45320による）
+            '「参照」モードの場合は出力不可とする
             tlb_btn_Print.Enabled = False
         Else
             'リストに保険がない場合は、削除・出力両方不可
