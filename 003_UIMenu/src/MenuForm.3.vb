@@ -30,7 +30,7 @@ Partial Public Class MenuForm
                 Me.Cursor = Cursors.Default
                 ' The preparation control is taken off if it was added, and currentFormID is
                 ' reset, so the menu counts no screen as open.
-                If prepareControl IsNot Nothing AndAlso Me.Controls.Contains(prepareControl) Then Me.Controls.Remove(prepareControl)
+                If Me.Controls.Contains(prepareControl) Then Me.Controls.Remove(prepareControl)
                 currentFormID = FormID.None
                 SetUsableButton()
                 SetNewUsableButton()
@@ -39,7 +39,7 @@ Partial Public Class MenuForm
                 Util.Logger.LogUtil.WriteLog(ex, Nothing)
                 MessageBoxViewer.ShowErrorDialog(ex)
                 Me.Cursor = Cursors.Default
-                If prepareControl IsNot Nothing AndAlso Me.Controls.Contains(prepareControl) Then Me.Controls.Remove(prepareControl)
+                If Me.Controls.Contains(prepareControl) Then Me.Controls.Remove(prepareControl)
                 currentFormID = FormID.None
                 SetUsableButton()
                 SetNewUsableButton()
