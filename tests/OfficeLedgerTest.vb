@@ -64,6 +64,9 @@ Public Class OfficeLedgerTest
         Assert.Equal("73", ledger.GetOfficeService(no, "73", "202001").GetServiceKindCode())
         Assert.True(ledger.GetOffice(no).CanBenefitService()) ' 小規模多機能(73)だけでも給付管理票を作る
         Assert.Equal(0, ledger.GetOfficeServiceSyoguksnCount())
+        ' 更新のあとで渡した事業所を変えても、キャッシュは保存した内容のまま
+        office.SetOfficeName("保存しない")
+        Assert.Equal("変更", ledger.GetOffice(no).GetOfficeName())
 
         ' 削除: サービスも消え、もう読めない
         ledger.RemoveOffice(office)

@@ -207,6 +207,8 @@ namespace Business.Ledger.MOffice
 				OfficeLedgerDAOFactory.GetOfficeLedgerDAO().UpdateOffice(ref myTransaction,
 					office);
 
+				myTransaction.Commit();
+
 				// ログイン事業所を更新した場合、保持しているログイン事業所も置き換える
 				if (loginOffice != null
 					&& loginOffice.GetOfficeNo().Equals(office.GetOfficeNo())) {
@@ -214,10 +216,8 @@ namespace Business.Ledger.MOffice
 				}
 
 				if (HasCahedOffice(office)) {
-					cachedOffices[office.GetOfficeNo()] = office;
+					cachedOffices[office.GetOfficeNo()] = office.Clone();
 				}
-
-				myTransaction.Commit();
 
 			} catch (DAOException myDAOException) {
 				myTransaction.Rollback();
