@@ -58,8 +58,9 @@ Partial Public Class MDBUpdateForm
     ''' <remarks>別スレッドから呼ばれる関数。クロススレッドアクセスを回避している。
     ''' 自動開始の場合（AutoStart()メソッド）にこの関数に入る</remarks>
     Private Sub AutoStartDelegate()
-        ' InvokeRequired is only reliable once ShowDialog has created the window handle.
-        Do Until Me.IsHandleCreated : System.Threading.Thread.Sleep(10) : Loop
+        ' InvokeRequired turns True only once ShowDialog has created the window handle and noted its
+        ' thread. Under Mono, IsHandleCreated is True a little earlier, while InvokeRequired is still False.
+        Do Until Me.InvokeRequired : System.Threading.Thread.Sleep(10) : Loop
         If Me.InvokeRequired Then
             ' AutoStart blocks in the SetMessage loop, so it is queued onto the UI thread and runs
             ' once the modal dialog is pumping messages.
